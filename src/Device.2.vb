@@ -1,0 +1,4 @@
+Partial Public Class Device
+    Inherits System.Windows.Forms.Form
+
+End Class
