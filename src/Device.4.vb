@@ -4,6 +4,94 @@ Imports System.Threading.Thread
 Partial Public Class Device
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Action codes of prepara_pulsante: each value is the N of the block If indice_pulsante = N that does it.
+    ''' </summary>
+    Public Enum Command As Byte
+        WRT_INPUT = 1
+        SET_OFFCJC = 10
+        WRT_INITADD = 11
+        WRT_COMMENT = 12
+        WRT_NAME = 13
+        WRT_WDTHR = 14
+        WRT_DELAY = 15
+        PUP_EV = 16
+        WDT_EV = 17
+        WDT_EN = 18
+        WRT_SYNC = 19
+        CNG_DOUT0 = 20
+        CNG_DOUT1 = 21
+        CNG_DOUT2 = 22
+        CNG_DOUT3 = 23
+        CNG_DOUT4 = 24
+        CNG_DOUT5 = 25
+        CNG_DOUT6 = 26
+        CNG_DOUT7 = 27
+        WRT_PUP = 28
+        WRT_SAFE = 29
+        CL_ENC_RE = 30
+        CL_ENC_FA = 31
+        WRT_TIM_ADDR = 32
+        ENC_0 = 33
+        ENC_1 = 34
+        ENC_2 = 35
+        ENC_3 = 36
+        ENC_4 = 37
+        ENC_5 = 38
+        ENC_6 = 39
+        ENC_7 = 40
+        RES_COUNTERS = 41
+        WRT_RES_COUNT_0 = 42
+        WRT_RES_COUNT_1 = 43
+        WRT_RES_COUNT_2 = 44
+        WRT_RES_COUNT_3 = 45
+        WRT_RES_COUNT_4 = 46
+        WRT_CH_ENA = 47
+        WRT_OUT0 = 48
+        WRT_OUT1 = 49
+        WRT_OUT2 = 50
+        WRT_OUT3 = 51
+        WRT_OUT4 = 52
+        WRT_OUT5 = 53
+        WRT_OUT6 = 54
+        WRT_OUT7 = 55
+        WRT_ALARM = 56
+        WRT_3024iso_PUP_0 = 57
+        WRT_3024iso_PUP_1 = 58
+        WRT_3024iso_PUP_2 = 59
+        WRT_3024iso_PUP_3 = 60
+        WRT_3024iso_PUP_SAFE_0 = 61
+        WRT_3024iso_PUP_SAFE_1 = 62
+        WRT_3024iso_PUP_SAFE_2 = 63
+        WRT_3024iso_PUP_SAFE_3 = 64
+        WRT_3011_PUP_0 = 65
+        WRT_3011_PUP_1 = 66
+        WRT_3011_PUP_SAFE_0 = 67
+        WRT_3011_PUP_SAFE_1 = 68
+        CNG_DOUT8 = 69
+        CNG_DOUT9 = 70
+        CNG_DOUT10 = 71
+        CNG_DOUT11 = 72
+        CNG_DOUT12 = 73
+        CNG_DOUT13 = 74
+        CNG_DOUT14 = 75
+        CNG_DOUT15 = 76
+        RESET_MAIN = 77
+        OFF_FRMWR = 78
+        COMP_CJC = 79
+        SET_VEXC = 80
+        EN_AL = 81
+        WRT_3025_PUP = 82
+        WRT_3025_PUP_SAFE = 83
+        SCRIVI_SOGLIE_FULL = 84
+        SCRIVI_SOGLIE_REL = 85
+        SCRIVI_DEL_SOGLIE = 86
+        SCRIVI_MINMAX1 = 87
+        SET_OFFCJC_ch1 = 88
+        COMP_CJC_ch1 = 89
+        WRT_OFF_STRAIN_ch1 = 90
+    End Enum
+
 #Region "Button action"
 
 #Region "Azione bottoni"

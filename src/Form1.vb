@@ -798,7 +798,7 @@ Public Class Form1
     End Sub
 
     'Chiudi l'applicazione
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.Closing
+    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Cancelling here means Me.Close() never closes this form by itself. Shutdown is handed to
         ' Introduzione.Close(), and ExitToolStripMenuItem_Click relies on this.
         e.Cancel = True

@@ -606,7 +606,6 @@ Module Module1
                 If Not Form1.SerialPort1.IsOpen() Then
                     Try
                         Form1.SerialPort1.Open()
-                        Form1.SerialPort1.IsOpen()
                     Catch ex As Exception
                         MsgBox(ex.Message)
                         Continue For
