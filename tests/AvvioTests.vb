@@ -1,0 +1,37 @@
+''' <summary>
+''' The program's start: start form, language choice, model menu, and one poll over TCP and RTU.
+''' </summary>
+Public Class AvvioTests
+
+    <Fact>
+    Public Sub Avvio_lingua_modello_e_lettura()
+        StartProgram()
+        Dim versione = UiGet(Function() Forms.Introduzione.Label_vers.Text)
+        Assert.StartsWith("Vers. ", versione)
+
+        Dim messaggi = Ui(Sub()
+                              Forms.Introduzione.Chk_porte.Checked = False
+                              Forms.Introduzione.italiano.PerformClick()
+                          End Sub)
+        Assert.Contains(messaggi, Function(m) m.StartsWith("Attenzione"))
+        Assert.Equal("Porta COM", UiGet(Function() Forms.Form1.Label2.Text))
+        Assert.Contains("TCP-IP", UiGet(Function() Forms.Form1.porta.Items.Cast(Of Object).Select(Function(o) o.ToString()).ToList()))
+
+        For Each tcp In {True, False}
+            OpenModel(4, tcp)
+            Slave.WriteRegs(1, 0, 1234)
+            Ui(Sub()
+                   Forms.Form1.DAT3016ToolStripMenuItem.PerformClick()
+                   Forms.Device.true_add.Text = "1"
+                   Forms.Device.button_single_poll.PerformClick()
+               End Sub)
+            Assert.Equal("DAT3016", UiGet(Function() Modbus.Module1.dispositivo.disp))
+            Assert.True(UiGet(Function() Forms.Device.Visible))
+            Dim domanda = UiGet(Function() Forms.Form1.Txt_query.Text)
+            Dim risposta = UiGet(Function() Forms.Form1.Txt_response.Text)
+            Assert.Contains(If(tcp, "01 04 00 00", "01 04 00 00"), domanda.ToUpper())
+            Assert.Contains("04 D2", risposta.ToUpper())
+        Next
+    End Sub
+
+End Class

@@ -1,0 +1,22 @@
+#!/bin/bash
+# Builds the program, the stand-ins and the tests, starts the stand-ins in run/, runs the tests
+# under Xvfb with Mono, and stops the stand-ins.
+set -uo pipefail
+cd "$(dirname "$0")/.."
+set -e
+dotnet build -nologo -v q src/Modbus.vbproj
+dotnet build -nologo -v q stubs/Stubs.vbproj
+dotnet build -nologo -v q tests/Modbus.Tests.vbproj
+gcc -shared -fPIC -o stubs/libmodemlines.so stubs/modemlines.c -ldl
+mkdir -p run
+bash stubs/start.sh run
+trap 'bash stubs/stop.sh run' EXIT
+set +e
+runner=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472 -name xunit.console.exe | head -1)
+cd run
+MONO_IOMAP=all LD_PRELOAD="$PWD/../stubs/libmodemlines.so" xvfb-run -a -s "-screen 0 1600x1200x24" \
+    mono "$runner" ../tests/bin/Debug/net48/Modbus.Tests.dll -noshadow -parallel none 2>&1 | tee xunit.log
+rc=${PIPESTATUS[0]}
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' xunit.log |
+    while read -r t e f s; do echo "$((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; done
+exit $rc
