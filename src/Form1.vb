@@ -107,6 +107,7 @@ Public Class Form1
 
             ' Menu strip
             ExitToolStripMenuItem.Text = "Esci"
+            LanguageToolStripMenuItem.Text = "Lingua"
             SettingsToolStripMenuItem.Text = "Strumenti"
             ModelloToolStripMenuItem.Text = "Modello"
             WizardToolStripMenuItem.Text = "DIP Wizard "
@@ -132,6 +133,7 @@ Public Class Form1
 
             ' Menu strip
             ExitToolStripMenuItem.Text = "Exit"
+            LanguageToolStripMenuItem.Text = "Language"
             SettingsToolStripMenuItem.Text = "Tools"
             ModelloToolStripMenuItem.Text = "Model"
             WizardToolStripMenuItem.Text = "Wizard DIP"
@@ -157,6 +159,7 @@ Public Class Form1
 
             ' Menu strip
             ExitToolStripMenuItem.Text = "Quitter"
+            LanguageToolStripMenuItem.Text = "Langue"
             SettingsToolStripMenuItem.Text = "Outils"
             ModelloToolStripMenuItem.Text = "Dispositif"
             WizardToolStripMenuItem.Text = "DIP Assistant"
@@ -907,7 +910,7 @@ Public Class Form1
         Text_num_err_tcp.Text = numero_errori_tcp.ToString
     End Sub
     'Introduction form language
-    Private Sub LanguageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LanguageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LanguageToolStripMenuItem.Click
         If Introduzione.Visible = False Then
             Introduzione.Show()
             Me.Visible = False
