@@ -3,6 +3,17 @@ Imports System.Reflection
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TestCollectionOrderer("Modbus.Tests.AvvioPrima", "Modbus.Tests")>
+
+''' <summary>
+''' Runs AvvioTests first: it sees the program as it starts, before any other test chose a language.
+''' </summary>
+Public Class AvvioPrima
+    Implements ITestCollectionOrderer
+    Public Function OrderTestCollections(ByVal collezioni As IEnumerable(Of Xunit.Abstractions.ITestCollection)) As IEnumerable(Of Xunit.Abstractions.ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return collezioni.OrderBy(Function(c) If(c.DisplayName.Contains("AvvioTests"), 0, 1)).ToList()
+    End Function
+End Class
 
 ''' <summary>
 ''' Runs the program through its own start (the VB application framework) on one UI thread, where
