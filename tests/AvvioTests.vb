@@ -21,6 +21,7 @@ Public Class AvvioTests
             OpenModel(4, tcp)
             Slave.WriteRegs(1, 0, 1234)
             Ui(Sub()
+                   Forms.Form1.Txt_response.Text = ""
                    Forms.Form1.DAT3016ToolStripMenuItem.PerformClick()
                    Forms.Device.true_add.Text = "1"
                    Forms.Device.button_single_poll.PerformClick()
@@ -29,7 +30,7 @@ Public Class AvvioTests
             Assert.True(UiGet(Function() Forms.Device.Visible))
             Dim domanda = UiGet(Function() Forms.Form1.Txt_query.Text)
             Dim risposta = UiGet(Function() Forms.Form1.Txt_response.Text)
-            Assert.Contains(If(tcp, "01 04 00 00", "01 04 00 00"), domanda.ToUpper())
+            Assert.Contains("01 04 00 00", domanda.ToUpper())
             Assert.Contains("04 D2", risposta.ToUpper())
         Next
     End Sub

@@ -38,6 +38,8 @@ Friend Module Harness
     ''' </summary>
     Public Sub StartProgram()
         If ui_form IsNot Nothing Then Return
+        ' The runner changes the working directory; Mono opens COMn there.
+        If Environment.GetEnvironmentVariable("MODBUS_RUN_DIR") <> "" Then Environment.CurrentDirectory = Environment.GetEnvironmentVariable("MODBUS_RUN_DIR")
         Dim t As New Thread(Sub() Modbus.My.MyProject.Application.Run(New String() {}))
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True

@@ -14,7 +14,7 @@ trap 'bash stubs/stop.sh run' EXIT
 set +e
 runner=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472 -name xunit.console.exe | head -1)
 cd run
-MONO_IOMAP=all LD_PRELOAD="$PWD/../stubs/libmodemlines.so" xvfb-run -a -s "-screen 0 1600x1200x24" \
+MODBUS_RUN_DIR="$PWD" MONO_IOMAP=all LD_PRELOAD="$PWD/../stubs/libmodemlines.so" xvfb-run -a -s "-screen 0 1600x1200x24" \
     mono "$runner" ../tests/bin/Debug/net48/Modbus.Tests.dll -noshadow -parallel none -appdomains denied 2>&1 | tee xunit.log
 rc=${PIPESTATUS[0]}
 sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' xunit.log |
