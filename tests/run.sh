@@ -3,6 +3,7 @@
 # under Xvfb with Mono, and stops the stand-ins.
 set -uo pipefail
 cd "$(dirname "$0")/.."
+root=$PWD
 set -e
 dotnet build -nologo -v q src/Modbus.vbproj
 dotnet build -nologo -v q stubs/Stubs.vbproj
@@ -10,7 +11,7 @@ dotnet build -nologo -v q tests/Modbus.Tests.vbproj
 gcc -shared -fPIC -o stubs/libmodemlines.so stubs/modemlines.c -ldl
 mkdir -p run
 bash stubs/start.sh run
-trap 'bash stubs/stop.sh run' EXIT
+trap 'bash "$root/stubs/stop.sh" "$root/run"' EXIT
 set +e
 runner=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472 -name xunit.console.exe | head -1)
 cd run
