@@ -285,7 +285,7 @@ Partial Public Class terminale_comunicazione
                 .byte_count_ter = Val(cnt.Text.ToString)
             End If
 
-            If .funzion_ter = 03 And .funzion_ter = 4 Then
+            If .funzion_ter = 16 Or .funzion_ter = 23 Or .funzion_ter = 20 Then
                 'crea comando trasm
                 comando.bite_val(0) = Val(bite0.Text.ToString)
                 comando.bite_val(1) = Val(bite1.Text.ToString)

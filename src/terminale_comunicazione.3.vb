@@ -24,11 +24,11 @@ Partial Public Class terminale_comunicazione
         ' connection check in this handler.
         If abilita_tcp = False Then
             If Form1.SerialPort1.IsOpen = False Then
-                If lingua_i = 1 Then
+                If lingua_i = True Then
                     MsgBox("Porta Com non aperta", MsgBoxStyle.Information)
-                ElseIf lingua_e = 1 Then
+                ElseIf lingua_e = True Then
                     MsgBox("Port not open", MsgBoxStyle.Information)
-                ElseIf lingua_f = 1 Then
+                ElseIf lingua_f = True Then
                     MsgBox("Port non ouvert", MsgBoxStyle.Information)
                 End If
                 ' Leaves the stop flag set so the next click is treated as a start. The port check
@@ -75,7 +75,7 @@ fine:
 
     End Sub
 
-    Private Sub terminale_comunicazione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub terminale_comunicazione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Gr_test_reg.Visible = False
         btn_set_same.Visible = False
@@ -150,7 +150,7 @@ fine:
             Panello_calcolatore.Visible = False
         End If
 
-        If lingua_i = 1 Then
+        If lingua_i = True Then
             Me.Text = "Terminale Modbus"
             Label1.Text = "Indirizzo"
             Label2.Text = "Funzione"
@@ -160,10 +160,10 @@ fine:
             ' functions start at 1. Sel_funz_combo_SelectedIndexChanged, Button1_Click and
             ' btn_copia_byte_Click rely on these positions: 1 FC01, 2 FC02, 3 FC03, 4 FC04, 5
             ' FC05, 6 FC06, 7 FC15, 8 FC16, 9 FC23, and 10 and 11 for the two EEPROM entries. If
-            ' no language flag is 1, no prompt is added and every index shifts down by one.
+            ' no language flag is set, no prompt is added and every index shifts down by one.
             Sel_funz_combo.Items.Add("Selezionare funzione:")
             Label46.Text = "Indicare in contatore byte il valore del numero di byte da scrivere; 2 bytes (H & L) scrivono un registro da 16 bit"
-        ElseIf lingua_e = 1 Then
+        ElseIf lingua_e = True Then
             Me.Text = "Modbus Terminal"
             Label1.Text = "Address"
             Label2.Text = "Function"
@@ -172,7 +172,7 @@ fine:
             Sel_funz_combo.Items.Add("Select function:")
             Label46.Text = "Write in Counter the value of the number of bytes to write; 2 bytes (H & L) write a register of 16 bit"
 
-        ElseIf lingua_f = 1 Then
+        ElseIf lingua_f = True Then
             Me.Text = "Modbus Terminal"
 
             Label1.Text = "Adresse"
@@ -234,15 +234,15 @@ fine:
                 Label81.Visible = False
                 val_sub_func.Visible = False
                 Label43.Text = "Start coil"
-                If lingua_i = 1 Then
+                If lingua_i = True Then
                     Label48.Text = "Stato coil" & vbCrLf & "tick => bit = 1"
                     Label44.Text = "N°Coil"
                     Label45.Text = "Indirizzo: 10002->1 o 00002->1"
-                ElseIf lingua_e = 1 Then
+                ElseIf lingua_e = True Then
                     Label48.Text = "Coil status" & vbCrLf & "tick => bit = 1"
                     Label44.Text = "N°Coil"
                     Label45.Text = "Addressing: 10002->1 or 00002->1"
-                ElseIf lingua_f = 1 Then
+                ElseIf lingua_f = True Then
                     Label48.Text = "Coil status" & vbCrLf & "tick => bit = 1"
                     Label44.Text = "N°Coil"
                     Label45.Text = "Adressage: 10002->1 ou 00002->1"
@@ -276,20 +276,20 @@ fine:
                 If Sel_funz_combo.SelectedIndex <> 5 Then
                     Label44.Text = "N°Reg"
                     Label43.Text = "Start reg"
-                    If lingua_i = 1 Then
+                    If lingua_i = True Then
                         Label45.Text = "Indirizzo: 40002->1 o 30002->1"
-                    ElseIf lingua_e = 1 Then
+                    ElseIf lingua_e = True Then
                         Label45.Text = "Addressing: 40002->1 or 30002->1"
-                    ElseIf lingua_f = 1 Then
+                    ElseIf lingua_f = True Then
                         Label45.Text = "Addressage: 40002->1 ou 30002->1"
                     End If
                 Else
                     Label43.Text = "Start coil"
-                    If lingua_i = 1 Then
+                    If lingua_i = True Then
                         Label45.Text = "Indirizzo: 10002->1 o 00002->1"
-                    ElseIf lingua_e = 1 Then
+                    ElseIf lingua_e = True Then
                         Label45.Text = "Addressing: 10002->1 or 00002->1"
-                    ElseIf lingua_f = 1 Then
+                    ElseIf lingua_f = True Then
                         Label45.Text = "Addressage: 10002->1 ou 00002->1"
                     End If
 
@@ -297,11 +297,11 @@ fine:
 
                 ' For the single writes, the count field carries the value to write.
                 If Sel_funz_combo.SelectedIndex = 5 Or Sel_funz_combo.SelectedIndex = 6 Then
-                    If lingua_i = 1 Then
+                    If lingua_i = True Then
                         Label44.Text = "Valore"
-                    ElseIf lingua_e = 1 Then
+                    ElseIf lingua_e = True Then
                         Label44.Text = "Value"
-                    ElseIf lingua_f = 1 Then
+                    ElseIf lingua_f = True Then
                         Label44.Text = "Valeur"
                     End If
 
@@ -323,15 +323,15 @@ fine:
                 Label81.Visible = False
                 val_sub_func.Visible = False
                 Label43.Text = "Start coil"
-                If lingua_i = 1 Then
+                If lingua_i = True Then
                     Label48.Text = "Stato coil"
                     Label44.Text = "Val Coil"
                     Label45.Text = "Indirizzo: 10002->1 o 00002->1"
-                ElseIf lingua_e = 1 Then
+                ElseIf lingua_e = True Then
                     Label48.Text = "Coil status"
                     Label44.Text = "Coil val"
                     Label45.Text = "Addressing: 10002->1 or 00002->1"
-                ElseIf lingua_f = 1 Then
+                ElseIf lingua_f = True Then
                     Label48.Text = "Coil status"
                     Label44.Text = "Coil val"
                     Label45.Text = "Addressage: 10002->1 ou 00002->1"
@@ -355,11 +355,11 @@ fine:
                 val_sub_func.Visible = False
                 Label43.Text = "Start reg"
                 Label44.Text = "N°Reg"
-                If lingua_i = 1 Then
+                If lingua_i = True Then
                     Label45.Text = "Indirizzo: 40002->1 o 30002->1"
-                ElseIf lingua_e = 1 Then
+                ElseIf lingua_e = True Then
                     Label45.Text = "Addressing: 40002->1 or 30002->1"
-                ElseIf lingua_f = 1 Then
+                ElseIf lingua_f = True Then
                     Label45.Text = "Addressage: 40002->1 ou 30002->1"
                 End If
                 Label45.Visible = True
@@ -380,11 +380,11 @@ fine:
                 val_sub_func.Visible = False
                 Label43.Text = "Read Start reg"
                 Label44.Text = "Read N°Reg"
-                If lingua_i = 1 Then
+                If lingua_i = True Then
                     Label45.Text = "Indirizzo: 40002->1"
-                ElseIf lingua_e = 1 Then
+                ElseIf lingua_e = True Then
                     Label45.Text = "Addressing: 40002->1"
-                ElseIf lingua_f = 1 Then
+                ElseIf lingua_f = True Then
                     Label45.Text = "Addressage: 40002->1"
                 End If
 
@@ -447,7 +447,7 @@ fine:
             Label47.Visible = True
             TableLayoutPanel1.Visible = True
             numero_r.Enabled = False
-            If lingua_i = 1 Then
+            If lingua_i = True Then
                 Label47.Text = "Stato coil"
             Else
                 Label47.Text = "Coil status"
