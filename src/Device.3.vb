@@ -3,7 +3,7 @@ Imports System.Threading
 Partial Public Class Device
     Inherits System.Windows.Forms.Form
 
-    Public Sub button_single_poll_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub button_single_poll_Click(sender As System.Object, e As System.EventArgs) Handles button_single_poll.Click
         ' Any runtime error jumps to errHandler at the end, so the sub returns silently.
         On Error GoTo errHandler
 
@@ -73,7 +73,7 @@ Partial Public Class Device
                 Button_continuos.Text = "Lettura ciclica"
 
             ElseIf lingua_e = True Then
-                Button_continuos.Text = "Continuous Read"
+                Button_continuos.Text = "Continuos Read"
             ElseIf lingua_f = True Then
                 Button_continuos.Text = "Lecture continue"
 
@@ -125,7 +125,7 @@ errHandler:
     End Sub
 
 
-    Private Sub Button_continuos_Click(sender As Object, e As System.EventArgs)
+    Private Sub Button_continuos_Click(sender As Object, e As System.EventArgs) Handles Button_continuos.Click
         On Error GoTo errHandler
 
         device_send = True
@@ -152,7 +152,7 @@ errHandler:
         button_single_poll.Enabled = False
         ' The button label holds the start/stop state, so it is compared with all three languages'
         ' texts.
-        If Button_continuos.Text = "Continuous Read" Or Button_continuos.Text = "Lettura ciclica" Or Button_continuos.Text = "Lecture continue" Then
+        If Button_continuos.Text = "Continuos Read" Or Button_continuos.Text = "Lettura ciclica" Or Button_continuos.Text = "Lecture continue" Then
             stop_misura = False
             Modbus.Form1.MenuStrip1.Enabled = False
             Button_continuos.Text = "Stop"
@@ -168,7 +168,7 @@ errHandler:
                 Button_continuos.Text = "Lettura ciclica"
 
             ElseIf lingua_e = True Then
-                Button_continuos.Text = "Continuous Read"
+                Button_continuos.Text = "Continuos Read"
             ElseIf lingua_f = True Then
                 Button_continuos.Text = "Lecture continue"
 

@@ -137,16 +137,16 @@ Partial Public Class Device
     Private Sub sync_B_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sync_B.Click
         prepara_pulsante(Command.WRT_SYNC)
     End Sub
-    Private Sub B_dig_out0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub B_dig_out0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_dig_out0.Click
         prepara_pulsante(Command.CNG_DOUT0)
     End Sub
-    Private Sub B_dig_out1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub B_dig_out1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_dig_out1.Click
         prepara_pulsante(Command.CNG_DOUT1)
     End Sub
-    Private Sub B_dig_out2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub B_dig_out2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_dig_out2.Click
         prepara_pulsante(Command.CNG_DOUT2)
     End Sub
-    Private Sub B_dig_out3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub B_dig_out3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_dig_out3.Click
         prepara_pulsante(Command.CNG_DOUT3)
     End Sub
     ''' <summary>
