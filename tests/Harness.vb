@@ -66,10 +66,11 @@ Friend Module Harness
     Public Function Ui(ByVal azione As Action, Optional ByVal secondi As Integer = 120) As List(Of String)
         StartProgram()
         Dim messaggi As New List(Of String)
+        Dim chiusi As New HashSet(Of Form)
         Dim ar = ui_form.BeginInvoke(azione)
         Dim limite = Now.AddSeconds(secondi)
         Do Until ar.IsCompleted
-            ChiudiMessaggi(messaggi)
+            ChiudiMessaggi(messaggi, chiusi)
             Thread.Sleep(30)
             If Now > limite Then Throw New TimeoutException("UI action still running; messages: " & String.Join(" | ", messaggi))
         Loop
@@ -86,14 +87,14 @@ Friend Module Harness
         Return valore
     End Function
 
-    Private Sub ChiudiMessaggi(ByVal messaggi As List(Of String))
+    Private Sub ChiudiMessaggi(ByVal messaggi As List(Of String), ByVal chiusi As HashSet(Of Form))
         For Each f In Aperte()
             If Not f.GetType().Name.Contains("MessageBox") OrElse Not f.Visible Then Continue For
             Dim testo = f.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                 Where(Function(c) c.FieldType Is GetType(String) AndAlso c.Name.Contains("text")).
                 Select(Function(c) CStr(c.GetValue(f))).FirstOrDefault()
             If testo Is Nothing Then testo = f.Text
-            If messaggi.Count > 0 AndAlso messaggi.Last() Is testo Then Continue For
+            If Not chiusi.Add(f) Then Continue For
             messaggi.Add(testo)
             Dim mb = f
             mb.BeginInvoke(Sub()

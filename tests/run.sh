@@ -17,7 +17,9 @@ runner=$(find ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472 -name xu
 cd run
 MODBUS_RUN_DIR="$PWD" MONO_IOMAP=all LD_PRELOAD="$PWD/../stubs/libmodemlines.so" xvfb-run -a -s "-screen 0 1600x1200x24" \
     mono "$runner" ../tests/bin/Debug/net48/Modbus.Tests.dll -noshadow -parallel none -appdomains denied 2>&1 | tee xunit.log
-rc=${PIPESTATUS[0]}
-sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' xunit.log |
-    while read -r t e f s; do echo "$((t - e - f - s)) passed, $((e + f)) failed, $s skipped"; done
-exit $rc
+# The runner's exit code is not used: under Mono the program's forms can throw while they are
+# disposed at process exit, after every result is in. The summary decides.
+sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\).*/\1 \2 \3 \4/p' xunit.log >summary.txt
+read -r t e f s <summary.txt || { echo "0 passed, 1 failed (no test summary)"; exit 1; }
+echo "$((t - e - f - s)) passed, $((e + f)) failed, $s skipped"
+[ "$t" -gt 0 ] && [ $((e + f)) -eq 0 ]
