@@ -66,7 +66,7 @@ Public Class Prog_comm_par
                 Label6.Visible = False
         End Select
         Select Case dispositivo.disp
-            Case "DAT10019", "DAT3019", "DAT3016", "DAT3018", "DAT10016", "DAT10018", "DAT3022", "DAT3024", "DAT10024", "DAT3024ISO", "DAT1485"
+            Case "DAT10014", "DAT10015", "DAT10016", "DAT10017-I", "DAT10017-V", "DAT10018", "DAT10019", "DAT3015P-I", "DAT3015P-V", "DAT3016-P", "DAT3017P-I", "DAT3017P-V", "DAT3018-P", "DAT3019", "DAT3014", "DAT3016", "DAT3018", "DAT3011", "DAT3012", "DAT3022", "DAT3024", "DAT3024ISO", "DAT10024", "DAT3010", "DAT1485", "DAT3025", "DAT2016", "DAT2014", "DAT2015"
                 ' The type list is copied from Device.Cmb_inputtype0, so an index here means the
                 ' same entry as in that list. The list must hold at least one entry (two for
                 ' DAT3019/DAT10019), or setting SelectedIndex throws ArgumentOutOfRangeException.

@@ -189,7 +189,7 @@ Partial Public Class Taratura
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         Dim x As Double = 0
 
@@ -379,7 +379,7 @@ Partial Public Class Taratura
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
         MisuraCJC_cal.Text = ""
 
@@ -613,7 +613,7 @@ Partial Public Class Taratura
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         If select_chan.SelectedIndex = 0 Then
 
@@ -632,13 +632,13 @@ Partial Public Class Taratura
 
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
         My.Forms.Device.button_single_poll_Click(Me, System.EventArgs.Empty)
 
     End Sub
 
-    Private Sub avvia_taratura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub avvia_taratura_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles avvia_taratura.Click
 
         start_taratura()
 

@@ -12,6 +12,20 @@ Module Program
         Select Case args(0).ToLowerInvariant()
             Case "modbus"
                 ModbusSlave.Avvia(args)
+            Case "calys"
+                Calys.Avvia(args)
+            Case "microcal"
+                Microcal.Avvia(args)
+            Case "additel"
+                Additel.Avvia(args)
+            Case "multimetro"
+                Multimetro.Avvia(args)
+            Case "alimentatore"
+                Alimentatore.Avvia(args)
+            Case "switchbox"
+                SwitchBox.Avvia(args)
+            Case "msc"
+                Msc.Avvia(args)
             Case Else
                 Console.Error.WriteLine("unknown stand-in: " & args(0))
                 Environment.Exit(2)

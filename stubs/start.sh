@@ -52,3 +52,18 @@ start_stub modbus 502 5001
 link_com COM1 5001
 
 # Instruments: one start_stub and one link_com line each.
+# Bench instruments (stubs/Strumento.vb): serial line on 127.0.0.1:50nn, control on 60nn, pty COMn.
+start_stub multimetro 5003 6003
+link_com COM3 5003
+start_stub alimentatore 5004 6004
+link_com COM4 5004
+start_stub microcal 5005 6005
+link_com COM5 5005
+start_stub additel 5006 6006
+link_com COM6 5006
+start_stub msc 5007 6007
+link_com COM7 5007
+start_stub calys 5008 6008
+link_com COM8 5008
+start_stub switchbox 5009 6009
+link_com COM9 5009
