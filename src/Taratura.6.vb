@@ -167,7 +167,7 @@ Partial Public Class Taratura
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the expected reply from the first eight received values and compares it with the
+    ''' Rebuilds the expected reply from the first eight received values (six over TCP) and compares it with the
     ''' message of the command that was sent. The result is stored in taratura_corretta and also
     ''' returned.
     ''' </summary>
@@ -179,8 +179,9 @@ Partial Public Class Taratura
         ' Cleared first so a success from an earlier call cannot survive a mismatch now.
         taratura_corretta = False
 
-        ' Reads exactly indices 0 to 7 of dati_ricevuti. Any extra entries are ignored.
-        For x = 0 To 7
+        ' Reads indices 0 to 7 of dati_ricevuti (0 to 5 over TCP, whose message has no CRC).
+        ' Any extra entries are ignored.
+        For x = 0 To If(abilita_tcp, 5, 7)
             stringa_cfr = ""
             ' Val takes only the leading numeric part of the text and gives 0 when there is none,
             ' so "12abc" counts as 12 and "" as 0. CInt then rounds to the nearest integer and

@@ -70,10 +70,14 @@ Public Class TaraturaCalibrazioneTests
 
     <Fact>
     Public Sub Copia_valori_taratura_scrive_il_comando_16()
-        ApriTaratura(4, False)
+        ' Over TCP: the echo has no CRC.
+        ApriTaratura(4, True)
         Slave.WriteRegs(1, 0, 0)
-        Ui(Sub() Forms.Taratura.Copia_valori_taratura.PerformClick())
+        Dim messaggi = Ui(Sub() Forms.Taratura.Copia_valori_taratura.PerformClick())
+        Assert.Empty(messaggi)
         Assert.Equal(16, Slave.ReadRegs(1, 0, 1)(0))
+        Assert.Contains("Comando 16: 01 06 00 00 00 10", Log())
+        Assert.EndsWith(" corretta", Log().TrimEnd())
     End Sub
 
     <Fact>
