@@ -93,6 +93,31 @@ Public Class Form1
         ' Time serial (ms) in the textbox
         time_com.Text = time_serial.ToString
         ' If none of the three language flags is set, the designer texts are kept.
+        imposta_lingua()
+        'menutrip 
+        Select Case cliente
+            Case "LANROZA"
+                WizardToolStripMenuItem.Visible = True
+            Case "RENVENIA"
+                WizardToolStripMenuItem.Visible = False
+        End Select
+        ' DAT3010 and DAT3148GALVANO are offered only when collaudo is set.
+        If collaudo = True Then
+            DAT3010ToolStripMenuItem.Visible = True
+            DAT3148GALVANOToolStripMenuItem.Visible = True
+        Else
+            DAT3010ToolStripMenuItem.Visible = False
+            DAT3148GALVANOToolStripMenuItem.Visible = False
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets Form1's own texts from the language flags: called by Form1_load and, through
+    ''' cambia_lingua, by Introduzione's flags.
+    ''' </summary>
+    Public Sub imposta_lingua()
         If lingua_i = True Then
             Label2.Text = "Porta COM"
             Label4.Text = "Parità"
@@ -172,23 +197,24 @@ Public Class Form1
             Label17.Text = "N° TCP erreurs"
 
         End If
-        'menutrip 
-        Select Case cliente
-            Case "LANROZA"
-                WizardToolStripMenuItem.Visible = True
-            Case "RENVENIA"
-                WizardToolStripMenuItem.Visible = False
-        End Select
-        ' DAT3010 and DAT3148GALVANO are offered only when collaudo is set.
-        If collaudo = True Then
-            DAT3010ToolStripMenuItem.Visible = True
-            DAT3148GALVANOToolStripMenuItem.Visible = True
-        Else
-            DAT3010ToolStripMenuItem.Visible = False
-            DAT3148GALVANOToolStripMenuItem.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Introduzione's flags after File > Language: Form1 is loaded already, so its texts, the port
+    ''' texts and the status text are set again in the new language, as Load, porta and Apri_porta set them.
+    ''' </summary>
+    Public Sub cambia_lingua()
+        imposta_lingua()
+        porta_SelectedIndexChanged(Me, EventArgs.Empty)
+        If Lb_status.Text = "" Then Exit Sub
+        Dim aperta As Boolean = staus_porta.BackColor = Color.LawnGreen
+        If lingua_i = True Then
+            Lb_status.Text = If(abilita_tcp, If(aperta, "Socket Aperto", "Socket Chiuso"), If(aperta, "Porta Aperta", "Porta Chiusa"))
+        ElseIf lingua_e = True Then
+            Lb_status.Text = If(abilita_tcp, If(aperta, "Socket Open", "Socket Closed"), If(aperta, "Port Open", "Port Closed"))
+        ElseIf lingua_f = True Then
+            Lb_status.Text = If(abilita_tcp, If(aperta, "Socket Ouverte", "Socket Fermée"), If(aperta, "Port Ouvert", "Port Fermée"))
         End If
-
-
     End Sub
 
     ' Function to select from menu strip at catalog strings
@@ -803,8 +829,12 @@ Public Class Form1
     'Chiudi l'applicazione
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Cancelling here means Me.Close() never closes this form by itself. Shutdown is handed to
-        ' Introduzione.Close(), and ExitToolStripMenuItem_Click relies on this.
+        ' Introduzione.Close(), and ExitToolStripMenuItem_Click relies on this. The forms Form1 owns
+        ' are closed first, so none is left for the finalizer at exit.
         e.Cancel = True
+        For Each f As Form In Me.OwnedForms
+            f.Close()
+        Next
         Introduzione.Close()
     End Sub
 

@@ -42,6 +42,7 @@ Public Class Introduzione
         lingua_i = False
         lingua_f = False
         lingua_e = True
+        Form1.cambia_lingua()
         Form1.Show()
         Me.Visible = False
 
@@ -51,6 +52,7 @@ Public Class Introduzione
         lingua_i = True
         lingua_f = False
         lingua_e = False
+        Form1.cambia_lingua()
         Form1.Show()
         Me.Visible = False
 
@@ -60,6 +62,7 @@ Public Class Introduzione
         lingua_i = False
         lingua_f = True
         lingua_e = False
+        Form1.cambia_lingua()
         Form1.Show()
         Me.Visible = False
     End Sub

@@ -56,6 +56,11 @@ Public Class SwitchTests
         Ui(Sub() Forms.Introduzione.fra.PerformClick())
         Assert.True(UiGet(Function() Forms.Form1.Visible))
         Assert.False(UiGet(Function() Forms.Introduzione.Visible))
+        ' Form1 itself, loaded already, takes it too: a label, a menu, the socket texts and status.
+        Assert.Equal("Port COM", UiGet(Function() Forms.Form1.Label2.Text))
+        Assert.Equal("Quitter", UiGet(Function() Forms.Form1.ExitToolStripMenuItem.Text))
+        Assert.Equal("Ouvrir Socket", UiGet(Function() Forms.Form1.Apri_porta.Text))
+        Assert.Equal("Socket Ouverte", UiGet(Function() Forms.Form1.Lb_status.Text))
         ' A form opened afterwards takes the new language.
         Ui(Sub() Forms.Form1.DipswitchToolStripMenuItem.PerformClick())
         Assert.Equal("Interrupteur DIP", UiGet(Function() Forms.switch.Text))
