@@ -3280,11 +3280,11 @@ Partial Public Class Device
 
             '------------------------------------------------------------
             'controllo indirizzo
-            If Not indice_pulsante = 19 Then
+            If Not (indice_pulsante = 19 Or indice_pulsante = 32) Then
                 ' The address check runs after the request fields are filled, so it covers both
-                ' the address set at the top and the collaudo substitution. Button 19 is exempt
-                ' because its Case Else sends to address 0xFF, which lies outside 1 to 247. Every
-                ' failure leaves the method before crea_comando, so nothing is sent.
+                ' the address set at the top and the collaudo substitution. Buttons 19 and 32 are
+                ' exempt because block 32 and 19's Case Else send to address 0xFF, which lies outside
+                ' 1 to 247. Every failure leaves the method before crea_comando, so nothing is sent.
                 If .indirizzo_ter < 1 Or .indirizzo_ter > 247 Then
                     If lingua_i Then
 

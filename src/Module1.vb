@@ -3022,21 +3022,21 @@ Module Module1
             tipo(1) = Val(dati_ricevuti(29))
             tipo(0) = Val(dati_ricevuti(30))
 
-            valore_pup_3011_outan_0 = Val(dati_ricevuti(31)) * 256 + Val(dati_ricevuti(32))
+            valore_pup_3011_outan_0 = Val(dati_ricevuti(37)) * 256 + Val(dati_ricevuti(38))
             If (valore_pup_3011_outan_0 >= 32768) Then
                 valore_pup_3011_outan_0 = valore_pup_3011_outan_0 - 65536
             End If
 
-            valore_pup_3011_outan_1 = Val(dati_ricevuti(33)) * 256 + Val(dati_ricevuti(34))
+            valore_pup_3011_outan_1 = Val(dati_ricevuti(39)) * 256 + Val(dati_ricevuti(40))
             If (valore_pup_3011_outan_1 >= 32768) Then
                 valore_pup_3011_outan_1 = valore_pup_3011_outan_1 - 65536
             End If
-            valore_safe_3011_outan_0 = Val(dati_ricevuti(35)) * 256 + Val(dati_ricevuti(36))
+            valore_safe_3011_outan_0 = Val(dati_ricevuti(41)) * 256 + Val(dati_ricevuti(42))
             If (valore_safe_3011_outan_0 >= 32768) Then
                 valore_safe_3011_outan_0 = valore_safe_3011_outan_0 - 65536
             End If
 
-            valore_safe_3011_outan_1 = Val(dati_ricevuti(37)) * 256 + Val(dati_ricevuti(38))
+            valore_safe_3011_outan_1 = Val(dati_ricevuti(43)) * 256 + Val(dati_ricevuti(44))
             If (valore_safe_3011_outan_1 >= 32768) Then
                 valore_safe_3011_outan_1 = valore_safe_3011_outan_1 - 65536
             End If

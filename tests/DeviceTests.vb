@@ -140,6 +140,18 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub Syncr_invia_all_indirizzo_FF()
+        Apri(0)
+        Dim messaggi = Ui(Sub()
+                              Forms.Form1.Txt_query.Text = ""
+                              Forms.Device.syncro.PerformClick()
+                          End Sub)
+        Assert.DoesNotContain("Error: address must be from 1 up to 247", messaggi)
+        ' Unit 0xFF, function 6, register 0, value 0; over TCP each query is added to the box.
+        Assert.Contains("FF 06 00 00 00 00", UiGet(Function() Forms.Form1.Txt_query.Text).ToUpper())
+    End Sub
+
+    <Fact>
     Public Sub Contatori_ed_encoder()
         Apri(14)
         Slave.WriteRegs(1, &HE, 1, 2, 3, 4, 5, 6, 7, 8)

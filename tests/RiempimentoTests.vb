@@ -80,8 +80,9 @@ Public Class RiempimentoTests
     <Fact>
     Public Sub IO_e_contatori_DAT3011_e_scrittura_di_un_flag()
         OpenModel(0, True)
-        ' Status block of leggi_in_3011 from 1203: frequencies, 32-bit counters, types (ch1 3, ch0 4), power-up and safe.
-        Slave.WriteRegs(1, 1203, 0, 50, 60, 70, 0, 5, 0, 6, 0, 7, 0, 0, 0, &H304, 2000, 65036, 3000, 4000)
+        ' Status block of leggi_in_3011 from 1203: frequencies, 32-bit counters, types (ch1 3, ch0 4), then
+        ' from 1220 (0x04C4) power-up and safe, read from the same reply bytes as over serial.
+        Slave.WriteRegs(1, 1203, 0, 50, 60, 70, 0, 5, 0, 6, 0, 7, 0, 0, 0, &H304, 1, 2, 3, 2000, 65036, 3000, 4000)
         Dim r(33) As Integer
         ' Register 8: inputs 0 and 2, falling latch 0, rising latch 1; outputs 0 and 2; flags power-up and watchdog event.
         r(8) = &HD02 : r(9) = &H500 : r(10) = &H600 : r(12) = 9 : r(14) = 1234 : r(15) = 100
