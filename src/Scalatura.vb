@@ -52,7 +52,9 @@ Public Class Scalatura
             For k = 0 To n_reg - 1
                 valore = Val(dati_ricevuti(3 + 2 * k)) * 256 + Val(dati_ricevuti(4 + 2 * k))
                 If valore > 32767 Then valore = valore - 65536
-                dgv_registri.Rows.Add(inizio + k, valore)
+                ' Kept as text: the grid parses a typed value with the converter of the value the
+                ' cell holds, and under Mono an Int32 there leaves "abc" in the cell, uncommitted.
+                dgv_registri.Rows.Add(inizio + k, valore.ToString)
             Next
         End If
         evento_scalatura = False

@@ -15,6 +15,14 @@ Public Class ScalaturaTests
            End Sub)
     End Sub
 
+    ''' <summary>Types testo into the value cell of riga, left open, as a user does before clicking Write.</summary>
+    Private Sub Digita(ByVal riga As Integer, ByVal testo As String)
+        Dim g = Forms.Scalatura.dgv_registri
+        g.CurrentCell = g.Rows(riga).Cells(1)
+        g.BeginEdit(True)
+        g.EditingControl.Text = testo
+    End Sub
+
     <Fact>
     Public Sub Scale_mostra_registri_30_e_scrive_il_valore_modificato()
         Slave.WriteRegs(1, 30, 11, 12, 13, 14, 15, 16, 17, 65535)
@@ -24,7 +32,7 @@ Public Class ScalaturaTests
         Assert.Equal({"30=11", "31=12", "32=13", "33=14", "34=15", "35=16", "36=17", "37=-1"}, righe)
 
         Ui(Sub()
-               Forms.Scalatura.dgv_registri.Rows(2).Cells(1).Value = "-300"
+               Digita(2, "-300")
                Forms.Scalatura.b_scrivi.PerformClick()
            End Sub)
         Assert.Equal({11, 12, 65236, 14}, Slave.ReadRegs(1, 30, 4))
@@ -37,7 +45,7 @@ Public Class ScalaturaTests
         ApriScalatura()
         Dim messaggi = Ui(Sub()
                               Forms.Scalatura.dgv_registri.Rows(0).Cells(1).Value = "5"
-                              Forms.Scalatura.dgv_registri.Rows(1).Cells(1).Value = "abc"
+                              Digita(1, "abc")
                               Forms.Scalatura.b_scrivi.PerformClick()
                           End Sub)
         ' One message, naming the register, in whichever language is in use.
