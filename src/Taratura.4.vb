@@ -189,6 +189,24 @@ Partial Public Class Taratura
 
     End Sub
 
+    ''' <summary>
+    ''' Sets Seriale_calibratore, closed first, for the Microcal 200 on cmb_com_mcal.
+    ''' </summary>
+    Private Sub porta_microcal()
+        If Seriale_calibratore.IsOpen Then Seriale_calibratore.Close()
+        Seriale_calibratore.PortName = cmb_com_mcal.SelectedItem.ToString
+        Seriale_calibratore.BaudRate = 9600
+        Seriale_calibratore.DataBits = 8
+        ' Code page 28591 is ISO-8859-1, which maps each byte 0 to 255 to one character,
+        ' so binary frame bytes pass through unchanged.
+        Seriale_calibratore.Encoding = System.Text.Encoding.GetEncoding(28591)
+
+        Seriale_calibratore.Parity = Parity.None
+        Seriale_calibratore.StopBits = StopBits.One
+        Seriale_calibratore.Handshake = Handshake.None
+        Seriale_calibratore.DtrEnable = False
+    End Sub
+
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         Dim x As Double = 0
@@ -205,20 +223,9 @@ Partial Public Class Taratura
 
             Try
 
-                If Seriale_calibratore.IsOpen Then Seriale_calibratore.Close()
                 ' With nothing selected in the combo, SelectedItem is Nothing and ToString throws.
                 ' The Catch shows the message and nothing is sent.
-                Seriale_calibratore.PortName = cmb_com_mcal.SelectedItem.ToString
-                Seriale_calibratore.BaudRate = 9600
-                Seriale_calibratore.DataBits = 8
-                ' Code page 28591 is ISO-8859-1, which maps each byte 0 to 255 to one character,
-                ' so binary frame bytes pass through unchanged.
-                Seriale_calibratore.Encoding = System.Text.Encoding.GetEncoding(28591)
-
-                Seriale_calibratore.Parity = Parity.None
-                Seriale_calibratore.StopBits = StopBits.One
-                Seriale_calibratore.Handshake = Handshake.None
-                Seriale_calibratore.DtrEnable = False
+                porta_microcal()
 
             Catch err As Exception
                 MsgBox(CStr(err.Message))

@@ -190,6 +190,7 @@ Partial Public Class Taratura
         Calcola_byte_float_32(dati_ricevuti(6), dati_ricevuti(5), dati_ricevuti(4), dati_ricevuti(3))
 
         controllo_flt_3025 = valore_float
+        txt_val_ee.Text = valore_float.ToString
 
     End Sub
 

@@ -75,8 +75,8 @@ Partial Public Class Taratura
             If Not CType(Tarat_man.Controls("Check_canale_" & canale), CheckBox).Checked Then Continue For
             Switch(Format(canale + 1, "00") & "C", 0)
             If chk_misure.Checked Then
-                Dim tz As Single = Val(Tarat_man.Controls("val_tz_" & canale).Text)
-                Dim ts As Single = Val(Tarat_man.Controls("val_ts_" & canale).Text)
+                Dim tz As Double = Val(Tarat_man.Controls("val_tz_" & canale).Text)
+                Dim ts As Double = Val(Tarat_man.Controls("val_ts_" & canale).Text)
                 controllo_punto(canale, tz, "zero")
                 controllo_punto(canale, (tz + ts) / 2, "mezzo")
                 controllo_punto(canale, ts, "span")
@@ -161,7 +161,7 @@ Partial Public Class Taratura
     ''' <summary>
     ''' Sets the calibrator to valore, reads the channel and judges the reading at punto_scala.
     ''' </summary>
-    Private Sub controllo_punto(ByVal canale As Byte, ByVal valore As Single, ByVal punto_scala As String)
+    Private Sub controllo_punto(ByVal canale As Byte, ByVal valore As Double, ByVal punto_scala As String)
         imposta_calibratore(valore)
         assegna_reg_canale_lettura(canale)
         controllo_canale(Val(dati_ricevuti(3)) * 256 + Val(dati_ricevuti(4)), valore, canale, punto_scala, CShort(Val(Txt_lim_err.Text)))
@@ -188,6 +188,15 @@ Partial Public Class Taratura
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         For c As Integer = 0 To 7
             CType(Tarat_man.Controls("Check_canale_" & c), CheckBox).Checked = False
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Seleziona tutto: ticks the eight channels.
+    ''' </summary>
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        For c As Integer = 0 To 7
+            CType(Tarat_man.Controls("Check_canale_" & c), CheckBox).Checked = True
         Next
     End Sub
 

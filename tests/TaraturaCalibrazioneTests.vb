@@ -87,14 +87,16 @@ Public Class TaraturaCalibrazioneTests
         Slave.WriteRegs(1, 14, 50, 1000)
         PreparaStart(0, 1)
         Ui(Sub()
+               Forms.Taratura.val_ts_1.Text = "100.1"
                Forms.Taratura.scelta_calys1200.Checked = True
                Forms.Taratura.cmb_com_calys.SelectedItem = "COM8"
                Forms.Taratura.sel_cal.SelectedIndex = 0
                Forms.Taratura.avvia_taratura.PerformClick()
            End Sub)
-        ' Calibration and copy commands reached the module; the calibrator ended on channel 1's span.
+        ' Calibration and copy commands reached the module; the calibrator ended on channel 1's span,
+        ' checked with the value as typed.
         Assert.Equal(16, Slave.ReadRegs(1, 0, 1)(0))
-        Assert.Equal("100 mV", Calys("SOUR:VOLT"))
+        Assert.Equal("100.1 mV", Calys("SOUR:VOLT"))
         Assert.Equal(Drawing.Color.LawnGreen, UiGet(Function() Forms.Taratura.ch_lo0.BackColor))
         Assert.Equal(Drawing.Color.Red, UiGet(Function() Forms.Taratura.ch_lo1.BackColor))
         Assert.Equal({"50", "50", "50", "1000"}, UiGet(Function() {Forms.Taratura.cont_min_0.Text, Forms.Taratura.cont_mez_0.Text, Forms.Taratura.cont_max_0.Text, Forms.Taratura.cont_max_1.Text}))
@@ -141,13 +143,16 @@ Public Class TaraturaCalibrazioneTests
     End Sub
 
     <Fact>
-    Public Sub Deseleziona_tutto_toglie_i_canali()
+    Public Sub Seleziona_e_deseleziona_tutto_i_canali()
         ApriTaratura(4, True)
+        Dim spuntati = Function() UiGet(Function() Enumerable.Range(0, 8).Count(Function(c) CType(Forms.Taratura.Controls.Find("Check_canale_" & c, True)(0), CheckBox).Checked))
         Ui(Sub()
                Forms.Taratura.Check_canale_3.Checked = True
                Forms.Taratura.Button9.PerformClick()
            End Sub)
-        Assert.False(UiGet(Function() Enumerable.Range(0, 8).Any(Function(c) CType(Forms.Taratura.Controls.Find("Check_canale_" & c, True)(0), CheckBox).Checked)))
+        Assert.Equal(0, spuntati())
+        Ui(Sub() Forms.Taratura.Button8.PerformClick())
+        Assert.Equal(8, spuntati())
     End Sub
 
     <Fact>
@@ -192,9 +197,11 @@ Public Class TaraturaCalibrazioneTests
                Forms.Taratura.txt_val_ee.Text = (12.5).ToString()
                Forms.Taratura.btn_scrivi_ee.PerformClick()
                Modbus.Module1.controllo_flt_3025 = 0
+               Forms.Taratura.txt_val_ee.Text = "0"
                Forms.Taratura.btn_leggi_ee.PerformClick()
            End Sub)
         Assert.Equal(12.5F, UiGet(Function() Modbus.Module1.controllo_flt_3025))
+        Assert.Equal((12.5F).ToString(), UiGet(Function() Forms.Taratura.txt_val_ee.Text))
     End Sub
 
     <Fact>

@@ -80,6 +80,22 @@ Public Class TaraturaStrumentiTests
     End Sub
 
     <Fact>
+    Public Sub Misura_temp_senza_Test_cal_su_Microcal_e_Calys_in_alternanza()
+        ApriTaratura()
+        Controllo(MICROCAL, "SET tamb 19.25")
+        Controllo(CALYS, "SET rjun 21.50")
+        Ui(Sub()
+               Forms.Taratura.cmb_com_mcal.SelectedItem = "COM5"
+               Forms.Taratura.cmb_com_calys.SelectedItem = "COM8"
+           End Sub)
+        ' Each reading sets its calibrator's port and closes it, whichever was read before.
+        For Each su_microcal In {True, False, True, False}
+            Ui(Sub() Forms.Taratura.scelta_mcal200.Checked = su_microcal)
+            Assert.Equal(If(su_microcal, (19.25F).ToString() & " °C", "21.50"), MisuraTemp())
+        Next
+    End Sub
+
+    <Fact>
     Public Sub Additel_imposta_tipo_e_valore_e_misura_la_tc_K()
         ApriTaratura()
         Assert.Empty(TestCal(Function() Forms.Taratura.scelta_additel, Function() Forms.Taratura.cmb_com_additel, "COM6", 2, "12"))
