@@ -13,19 +13,6 @@ Partial Public Class Device
         ' The writes go to the module that answered.
         address_comando = Val(true_add.Text)
 
-        Dim reg = Function(k As Integer) CInt(Val(dati_ricevuti(3 + 2 * k)) * 256 + Val(dati_ricevuti(4 + 2 * k)))
-        Dim sreg = Function(k As Integer) If(reg(k) >= 32768, reg(k) - 65536, reg(k))
-        Dim ctl = Function(nome As String) CObj(Controls.Find(nome, True)(0))
-        ' Raw value ÷ 10 ^ (decimals of the format), as text of the current culture.
-        Dim mostra = Function(grezzo As Double, f As String) (grezzo / 10 ^ If(InStr(f, ".") > 0, Len(f) - InStr(f, "."), 0)).ToString(f)
-        ' Block 47 and 90's scale for the type codes of DAT1485 and DAT2014/2015/2016.
-        Dim formato_47 = Function(cod As Integer) If(cod = 1 Or cod = 2, "0.00", If(cod = 4 Or cod = 5, "0.000", If(cod = 16, "0", "0.0")))
-        ' The indicators share a container: with AutoCheck off each keeps its own state.
-        Dim spia = Sub(nome As String, acceso As Boolean)
-                       ctl(nome).AutoCheck = False
-                       ctl(nome).Checked = acceso
-                   End Sub
-        Dim colore = Function(acceso As Boolean) If(acceso, Color.Red, Color.Gray)
         Dim codici(7) As Integer
         Dim tabella() As Integer = Nothing
         Dim per_47 As Boolean = False
@@ -112,7 +99,7 @@ Partial Public Class Device
                         fmt = "0.0"
                 End Select
                 For ch = 0 To 3
-                    ctl("Sync_" & ch).Text = mostra(sreg(&H14 + ch), fmt)
+                    campo("Sync_" & ch).Text = mostra(sreg(&H14 + ch), fmt)
                 Next
                 Sync_4.Text = mostra(sreg(&HF), fmt)
                 Sync_5.Text = mostra(sreg(&H13), fmt)
@@ -151,7 +138,7 @@ Partial Public Class Device
                 WDT_EV_p.BackColor = colore(coils And 2)
                 WDT_EN_p.BackColor = colore(coils And 1)
                 For n = 0 To dispositivo.n_dig_o - 1
-                    ctl("B_dig_out" & n).BackColor = colore(d_o >> n And 1)
+                    campo("B_dig_out" & n).BackColor = colore(d_o >> n And 1)
                 Next
                 ' Register 8: rising latches in the low byte, inputs in bits 8-10 and falling
                 ' latches above them (blocks 30-31 write l_f + inputs high, l_r low).
@@ -169,15 +156,15 @@ Partial Public Class Device
                 ' sync values from 0x16, DAT3028 with the even channels first (blocks 19, 48-55).
                 For ch = 0 To dispositivo.n_analog_o - 1
                     n = reg(&HD) >> ch And 1
-                    ctl("Cmb_inputtype" & ch).SelectedIndex = n
+                    campo("Cmb_inputtype" & ch).SelectedIndex = n
                     pos = If(dispositivo.disp = "DAT3028", If(ch Mod 2 = 0, ch \ 2, 4 + ch \ 2), ch)
-                    ctl("Misura_" & ch).Text = mostra(reg(dispositivo.reg_output_an + pos), "0.000")
+                    campo("Misura_" & ch).Text = mostra(reg(dispositivo.reg_output_an + pos), "0.000")
                     If dispositivo.disp = "DAT3024ISO" Or dispositivo.disp = "DAT10024" Then
                         ' Power-up at 0x16/0x1E and safe at 0x26/0x2E plus the channel, by type (blocks 57-64).
-                        ctl("Sync_" & ch).Text = mostra(reg(&H16 + n * 8 + ch), "0.000")
-                        ctl("Safe_" & ch & "_3024iso").Text = mostra(reg(&H26 + n * 8 + ch), "0.000")
+                        campo("Sync_" & ch).Text = mostra(reg(&H16 + n * 8 + ch), "0.000")
+                        campo("Safe_" & ch & "_3024iso").Text = mostra(reg(&H26 + n * 8 + ch), "0.000")
                     Else
-                        ctl("Sync_" & ch).Text = mostra(reg(&H16 + pos), "0.000")
+                        campo("Sync_" & ch).Text = mostra(reg(&H16 + pos), "0.000")
                     End If
                 Next
 
@@ -231,7 +218,7 @@ Partial Public Class Device
                     spia("Dig_In" & n, (d_i >> n And 1) = 1)
                 Next
                 For n = 0 To dispositivo.n_dig_o - 1
-                    ctl("B_dig_out" & n).BackColor = colore(d_o >> n And 1)
+                    campo("B_dig_out" & n).BackColor = colore(d_o >> n And 1)
                 Next
                 If dispositivo.disp = "DAT10188" Or dispositivo.disp = "DAT10130" Then
                     ' Rising latches in the high byte of 0x0D, falling in the low (blocks 30-31).
@@ -245,15 +232,15 @@ Partial Public Class Device
                 ' Counters from 0x0E, the eight registers block 41 clears.
                 If dispositivo.contatori Then
                     For n = 0 To 7
-                        ctl("counter" & n).Text = reg(&HE + n)
+                        campo("counter" & n).Text = reg(&HE + n)
                     Next
                 End If
         End Select
 
         ' Input types and measures from reg_ai, raw ÷ scale of the channel's type, signed.
         For ch = 0 To dispositivo.n_analog_i - 1
-            If tabella IsNot Nothing Then ctl("Cmb_inputtype" & ch).SelectedIndex = Array.IndexOf(tabella, codici(ch))
-            ctl("Misura_" & ch).Text = mostra(sreg(dispositivo.reg_input_an + ch), If(per_47, formato_47(codici(ch)), If(fmt_fisso, formattazione(codici(ch)))))
+            If tabella IsNot Nothing Then campo("Cmb_inputtype" & ch).SelectedIndex = Array.IndexOf(tabella, codici(ch))
+            campo("Misura_" & ch).Text = mostra(sreg(dispositivo.reg_input_an + ch), If(per_47, formato_47(codici(ch)), If(fmt_fisso, formattazione(codici(ch)))))
         Next
         ' CJC offset (block 10: ×10 on DAT1485/2016, unscaled on DAT3025, ×100 elsewhere) and the
         ' CJC measure after the channels, in the same scale.
@@ -274,5 +261,38 @@ Partial Public Class Device
             safe_value.Text = dectohex(reg(&HB) Mod 256, 2)
         End If
     End Sub
+
+    ' Register k of the poll's reply, unsigned and signed.
+    Private Function reg(ByVal k As Integer) As Integer
+        Return Val(dati_ricevuti(3 + 2 * k)) * 256 + Val(dati_ricevuti(4 + 2 * k))
+    End Function
+
+    Private Function sreg(ByVal k As Integer) As Integer
+        Return If(reg(k) >= 32768, reg(k) - 65536, reg(k))
+    End Function
+
+    Private Function campo(ByVal nome As String) As Object
+        Return Controls.Find(nome, True)(0)
+    End Function
+
+    ' Raw value ÷ 10 ^ (decimals of the format), as text of the current culture.
+    Private Function mostra(ByVal grezzo As Double, ByVal f As String) As String
+        Return (grezzo / 10 ^ If(InStr(f, ".") > 0, Len(f) - InStr(f, "."), 0)).ToString(f)
+    End Function
+
+    ' Block 47 and 90's scale for the type codes of DAT1485 and DAT2014/2015/2016.
+    Private Function formato_47(ByVal cod As Integer) As String
+        Return If(cod = 1 Or cod = 2, "0.00", If(cod = 4 Or cod = 5, "0.000", If(cod = 16, "0", "0.0")))
+    End Function
+
+    ' The indicators share a container: with AutoCheck off each keeps its own state.
+    Private Sub spia(ByVal nome As String, ByVal acceso As Boolean)
+        campo(nome).AutoCheck = False
+        campo(nome).Checked = acceso
+    End Sub
+
+    Private Function colore(ByVal acceso As Boolean) As Color
+        Return If(acceso, Color.Red, Color.Gray)
+    End Function
 
 End Class

@@ -81,13 +81,18 @@ Partial Public Class Taratura
 
     ''' <summary>
     ''' Runs one of Form_rampa_calys1200's Calys routines on this form's Seriale_calibratore, as
-    ''' Button4 configured it, so the Calys strings are written once, in the ramp form.
+    ''' Button4 configured it, so the Calys strings are written once, in the ramp form: Conf_calys
+    ''' with stato when stato is given, else Set_valore_calys with tipo and valore.
     ''' </summary>
-    Private Sub su_porta_calibratore(ByVal routine As Action)
+    Private Sub su_porta_calibratore(ByVal stato As String, ByVal tipo As Byte, ByVal valore As Double)
         Dim porta_rampa As IO.Ports.SerialPort = Form_rampa_calys1200.Seriale_calibratore1
         Form_rampa_calys1200.Seriale_calibratore1 = Seriale_calibratore
         Try
-            routine()
+            If stato <> "" Then
+                Form_rampa_calys1200.Conf_calys(stato)
+            Else
+                Form_rampa_calys1200.Set_valore_calys(tipo, valore)
+            End If
         Finally
             Form_rampa_calys1200.Seriale_calibratore1 = porta_rampa
         End Try
@@ -97,7 +102,7 @@ Partial Public Class Taratura
     ''' Sends stato ("REM", "LOC") to the Calys 1200.
     ''' </summary>
     Private Sub Conf_calys(ByVal stato As String)
-        su_porta_calibratore(Sub() Form_rampa_calys1200.Conf_calys(stato))
+        su_porta_calibratore(stato, 0, 0)
     End Sub
 
     ''' <summary>
@@ -105,7 +110,7 @@ Partial Public Class Taratura
     ''' </summary>
     Private Sub Set_calys(ByVal valore As Double, ByVal tipo As Byte)
         ' Only on a port Conf_calys opened: on a closed one the ramp routine would switch it to COM8.
-        If Seriale_calibratore.IsOpen Then su_porta_calibratore(Sub() Form_rampa_calys1200.Set_valore_calys(tipo, valore))
+        If Seriale_calibratore.IsOpen Then su_porta_calibratore("", tipo, valore)
     End Sub
 
     ''' <summary>
