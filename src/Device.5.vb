@@ -2216,6 +2216,7 @@ Partial Public Class Device
             '-----------------------------------
 
             If indice_pulsante = 32 Then
+                c = Val(true_add.Text)
                 .indirizzo_ter = &HFF
                 prep1 = 0
                 .funzion_ter = 6
@@ -3856,9 +3857,9 @@ Partial Public Class Device
                     delay(500)
                     seriale()
                 End If
-                ' true_add gets c back only when button 19 took the Case Else branch, that is, on
-                ' models other than DAT3022, DAT3024 and DAT3028.
-                If indice_pulsante = 19 And Not dispositivo.disp = "DAT3022" And Not dispositivo.disp = "DAT3024" And Not dispositivo.disp = "DAT3028" Then
+                ' true_add gets c back after the sends to address 0xFF: button 32 and button 19's
+                ' Case Else branch, that is, on models other than DAT3022, DAT3024 and DAT3028.
+                If indice_pulsante = 32 Or (indice_pulsante = 19 And Not dispositivo.disp = "DAT3022" And Not dispositivo.disp = "DAT3024" And Not dispositivo.disp = "DAT3028") Then
                     true_add.Text = c.ToString
                 End If
                 ' The poll is called directly after every request that passed

@@ -149,6 +149,11 @@ Public Class DeviceTests
         Assert.DoesNotContain("Error: address must be from 1 up to 247", messaggi)
         ' Unit 0xFF, function 6, register 0, value 0; over TCP each query is added to the box.
         Assert.Contains("FF 06 00 00 00 00", UiGet(Function() Forms.Form1.Txt_query.Text).ToUpper())
+        ' Over RTU no module answers 0xFF; the time-out must not leave 255 as the address to poll.
+        Apri(0, False)
+        messaggi = Ui(Sub() Forms.Device.syncro.PerformClick())
+        Assert.DoesNotContain("Error: address must be from 1 up to 247", messaggi)
+        Assert.Equal("1", UiGet(Function() Forms.Device.true_add.Text))
     End Sub
 
     <Fact>
