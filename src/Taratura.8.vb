@@ -54,8 +54,9 @@ Partial Public Class Taratura
 
     ''' <summary>
     ''' Sends one Microcal 200 frame (id, command, four data bytes, check high and low byte) on
-    ''' Seriale_calibratore, set for the Microcal as Button4 sets it and closed after the reply, and
-    ''' leaves the four data bytes of the reply, which has the same layout, in controllo1 to controllo4.
+    ''' Seriale_calibratore, set for the Microcal as Button4 sets it and closed after the exchange,
+    ''' failed or not, and leaves the four data bytes of the reply, which has the same layout, in
+    ''' controllo1 to controllo4.
     ''' </summary>
     Private Sub PutCal200(ByVal id As Byte, ByVal comando As Byte, ByVal d1 As Byte, ByVal d2 As Byte, ByVal d3 As Byte, ByVal d4 As Byte, ByVal check As Short)
         Dim risposta(7) As Byte
@@ -73,10 +74,10 @@ Partial Public Class Taratura
             controllo2 = risposta(3)
             controllo3 = risposta(4)
             controllo4 = risposta(5)
-            Seriale_calibratore.Close()
         Catch ex As Exception
             MsgBox("Errore di comunicazione calibratore", MsgBoxStyle.Critical)
         End Try
+        Seriale_calibratore.Close()
     End Sub
 
     ''' <summary>
@@ -115,7 +116,8 @@ Partial Public Class Taratura
 
     ''' <summary>
     ''' Reads the Calys 1200's reference junction temperature into misura_calys. The port is set
-    ''' from cmb_com_calys when closed, as read_additel does for its port, and closed after the reply.
+    ''' from cmb_com_calys when closed, as read_additel does for its port, and closed after the
+    ''' exchange, failed or not.
     ''' </summary>
     Private Sub read_calys()
         misura_calys = ""
@@ -137,10 +139,10 @@ Partial Public Class Taratura
             Seriale_calibratore.DiscardInBuffer()
             Seriale_calibratore.Write("SOUR:TC:RJUN?" & Chr(10))
             misura_calys = Seriale_calibratore.ReadLine().Trim()
-            Seriale_calibratore.Close()
         Catch ex As Exception
             MsgBox("Errore di comunicazione calibratore", MsgBoxStyle.Critical)
         End Try
+        Seriale_calibratore.Close()
     End Sub
 
     ''' <summary>

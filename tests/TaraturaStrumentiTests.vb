@@ -84,12 +84,19 @@ Public Class TaraturaStrumentiTests
         ApriTaratura()
         Controllo(MICROCAL, "SET tamb 19.25")
         Controllo(CALYS, "SET rjun 21.50")
+        ' The Calys first on COM3, where the multimeter never answers: one time-out, and the port is closed.
+        Dim messaggi = Ui(Sub()
+                              Forms.Taratura.scelta_calys1200.Checked = True
+                              Forms.Taratura.cmb_com_calys.SelectedItem = "COM3"
+                              Forms.Taratura.Button5.PerformClick()
+                          End Sub)
+        Assert.Equal("Errore di comunicazione calibratore", Assert.Single(messaggi))
         Ui(Sub()
                Forms.Taratura.cmb_com_mcal.SelectedItem = "COM5"
                Forms.Taratura.cmb_com_calys.SelectedItem = "COM8"
            End Sub)
         ' Each reading sets its calibrator's port and closes it, whichever was read before.
-        For Each su_microcal In {True, False, True, False}
+        For Each su_microcal In {False, True, False, True}
             Ui(Sub() Forms.Taratura.scelta_mcal200.Checked = su_microcal)
             Assert.Equal(If(su_microcal, (19.25F).ToString() & " °C", "21.50"), MisuraTemp())
         Next
