@@ -37,6 +37,7 @@ Partial Public Class Device
                 ElseIf lingua_f = True Then
                     MsgBox("Erreur: l'adresse doit être comprise entre 1 et 247", vbExclamation)
                 End If
+                stop_misura = True
                 Exit Sub
             End If
             If abilita_tcp = False AndAlso Modbus.Form1.SerialPort1.IsOpen = False Then
@@ -69,6 +70,7 @@ Partial Public Class Device
             ' Setting stop_misura ends a running continuous read. The label and both buttons are
             ' then reset, so the user can start again.
             stop_misura = True
+            Modbus.Form1.MenuStrip1.Enabled = True
             If lingua_i = True Then
                 Button_continuos.Text = "Lettura ciclica"
 
@@ -132,7 +134,7 @@ errHandler:
         terminale_send = False
         problema = False
 
-        If (abilita_tcp = False AndAlso Modbus.Form1.SerialPort1.IsOpen = False) Then
+        If (abilita_tcp = False AndAlso Modbus.Form1.SerialPort1.IsOpen = False AndAlso Button_continuos.Text <> "Stop") Then
             If lingua_i = True Then
                 MsgBox("Porta Com non aperta", vbInformation)
 
