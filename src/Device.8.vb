@@ -1,6 +1,8 @@
 Partial Public Class Device
     Inherits System.Windows.Forms.Form
 
+    Private alim_errore As Boolean = False
+
     Private Sub bt_tar_3014_Click(sender As System.Object, e As System.EventArgs) Handles bt_tar_3014.Click
         ' The multimeter and the power supply use COM3 and COM4 below. The device port must not be
         ' any of the listed ports.
@@ -55,9 +57,11 @@ Partial Public Class Device
             ' The supply output is switched off at 24 V and switched back on after the operator
             ' sets INIT, so the module powers up with INIT already set.
             conf_alim1(stato_alim, 24)
+            If alim_errore Then GoTo skip
             MsgBox("Mettere dispositivo in condizione di INIT,collegare decade al canale 0. Al click su OK, inizierà la programmazione e taratura Resistenza 500 ohm")
             stato_alim = True
             conf_alim1(stato_alim, 24)
+            If alim_errore Then GoTo skip
             ' With FRW_3014 set, a name write to address 1 serves as a communication check before
             ' calibration starts.
             If FRW_3014 = True Then
@@ -366,6 +370,7 @@ skip:
     ''' </summary>
     Public Sub conf_alim1(ByVal Stato As Boolean, ByVal Volt As Byte)
         Dim command As String = ""
+        alim_errore = False
         Try
             If Serialealimentatore.IsOpen = False Then Serialealimentatore.Open()
 
@@ -410,7 +415,8 @@ skip:
                 delay(500)
             End If
         Catch err As Exception
-            ' A failure only shows a message; the caller gets no result and carries on.
+            ' A failure shows a message and sets alim_errore for the caller to check.
+            alim_errore = True
             MsgBox("Errore comunicazione alimentatore", MsgBoxStyle.Critical)
             Exit Sub
         End Try
