@@ -204,17 +204,17 @@ Public Class Form_rampa_calys1200
             End If
 
             ' Imposto il valore iniziale della rampa
-            comandostringa = "RAMP:LOW " + inizio.ToString() + Chr(10)
+            comandostringa = "RAMP:LOW " + inizio.ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
             ' Imposto il fondo scala della rampa
-            comandostringa = "RAMP:HIGH " + fine.ToString() + Chr(10)
+            comandostringa = "RAMP:HIGH " + fine.ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
             ' Tempo della rampa
-            comandostringa = "RAMP:TIME " + durata.ToString() + Chr(10)
+            comandostringa = "RAMP:TIME " + durata.ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
@@ -389,32 +389,32 @@ Public Class Form_rampa_calys1200
             End If
 
             ' Imposto il valore iniziale della rampa
-            comandostringa = "CRAMP:LOW " + inizio.ToString() + Chr(10)
+            comandostringa = "CRAMP:LOW " + inizio.ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
             ' Imposto il fondo scala della rampa
-            comandostringa = "CRAMP:HIGH " + fine.ToString() + Chr(10)
+            comandostringa = "CRAMP:HIGH " + fine.ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
             ' Tempo della rampa
 
 
-            comandostringa = "CRAMP:LTIMe " + (durata / 1000).ToString() + Chr(10)
+            comandostringa = "CRAMP:LTIMe " + (durata / 1000).ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
-            comandostringa = "CRAMP:RTIMe " + (durata).ToString() + Chr(10)
+            comandostringa = "CRAMP:RTIMe " + (durata).ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
 
-            comandostringa = "CRAMP:HTIMe " + (durata / 1000).ToString() + Chr(10)
+            comandostringa = "CRAMP:HTIMe " + (durata / 1000).ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
-            comandostringa = "CRAMP:FTIMe " + (durata).ToString() + Chr(10)
+            comandostringa = "CRAMP:FTIMe " + (durata).ToString(System.Globalization.CultureInfo.InvariantCulture) + Chr(10)
             Seriale_calibratore1.DiscardOutBuffer()
             Seriale_calibratore1.Write(comandostringa)
             delay(100)
@@ -483,33 +483,33 @@ Public Class Form_rampa_calys1200
         Select Case tipo_ingr
             Case 0, 16
                 tipo_out = "VOLT "
-                val_out = (numero / 1000).ToString()
+                val_out = (numero / 1000).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 tipo_out_unit = "mV"
                 val_rampa = numero.ToString
             Case 1
                 tipo_out = "VOLT "
-                val_out = (numero).ToString()
+                val_out = (numero).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 tipo_out_unit = "V"
                 val_rampa = numero.ToString
             Case 2
                 tipo_out = "CURR "
-                val_out = (numero * 1000).ToString()
+                val_out = (numero * 1000).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 tipo_out_unit = "mA"
                 val_rampa = numero.ToString
             Case 3, 4
                 tipo_out = "RES "
-                val_out = (numero).ToString()
+                val_out = (numero).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 tipo_out_unit = "Ohm"
                 val_rampa = numero.ToString
             Case 5, 6, 7
                 tipo_out = "RTD "
-                val_out = (numero).ToString()
+                val_out = (numero).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 tipo_out_unit = "CEL"
                 val_rampa = numero.ToString
 
             Case 8, 9, 10, 11, 12, 13, 14, 15
                 tipo_out = "TC "
-                val_out = (numero).ToString()
+                val_out = (numero).ToString(System.Globalization.CultureInfo.InvariantCulture)
                 tipo_out_unit = "CEL"
                 val_rampa = numero.ToString
         End Select
@@ -537,7 +537,7 @@ Public Class Form_rampa_calys1200
                     comandostringa = "SOUR:RES:RANG 40OHM,10mA" & Chr(10)
                 ElseIf numero < 400 Then
                     comandostringa = "SOUR:RES:RANG 400OHM,10mA" & Chr(10)
-                ElseIf numero > 400 Then
+                ElseIf numero >= 400 Then
                     comandostringa = "SOUR:RES:RANG 4000OHM,1mA" & Chr(10)
                 End If
             End If
@@ -606,11 +606,11 @@ Public Class Form_rampa_calys1200
         Dim fine As Single
         Dim durata As Single
 
-        ' Val reads only a period as decimal point and stops at the first other character, so
-        ' "1,5" gives 1 and empty text gives 0.
-        inizio = Val(Txt_inizio.Text.ToString())
-        fine = Val(txt_fine.Text.ToString())
-        durata = Val(Txt_durata.Text.ToString())
+        ' Val reads only a period as decimal point, so a comma is turned into a period first;
+        ' "1,5" gives 1.5 and empty text gives 0.
+        inizio = Val(Txt_inizio.Text.ToString().Replace(",", "."))
+        fine = Val(txt_fine.Text.ToString().Replace(",", "."))
+        durata = Val(Txt_durata.Text.ToString().Replace(",", "."))
         Set_rampa_calys(Combo_sens.SelectedIndex, inizio, fine, durata)
 
     End Sub
@@ -826,9 +826,9 @@ Public Class Form_rampa_calys1200
         Dim durata As Single
         Dim cicli As Int16
 
-        inizio = Val(Txt_inizio.Text.ToString())
-        fine = Val(txt_fine.Text.ToString())
-        durata = Val(Txt_durata.Text.ToString())
+        inizio = Val(Txt_inizio.Text.ToString().Replace(",", "."))
+        fine = Val(txt_fine.Text.ToString().Replace(",", "."))
+        durata = Val(Txt_durata.Text.ToString().Replace(",", "."))
         ' Val returns a Double, which is rounded into Int16 here.
         cicli = Val(numero_cicli.Text.ToString())
         Set_rampa_ciclica_calys(Combo_sens.SelectedIndex, inizio, fine, durata, cicli)
