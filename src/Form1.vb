@@ -544,6 +544,8 @@ Public Class Form1
             ' StopBits takes the numeric value, so "1" gives StopBits.One and "2" gives
             ' StopBits.Two.
             SerialPort1.StopBits = Val(stop_porta.SelectedItem)
+            comando.rtu = (tipo_modbus.SelectedIndex = 0)
+            comando.asci = (tipo_modbus.SelectedIndex = 1)
             If comando.rtu = True Then
                 ' The Parity enum is None=0, Odd=1, Even=2, Mark=3, Space=4, so SelectedIndex
                 ' cannot be cast directly. Index 3 ("Space") must become 4. The case order must
@@ -608,10 +610,12 @@ Public Class Form1
                         comopen3 = SerialPort1.IsOpen
                     Catch ex As Exception
                         ' Any failure to open ends here, not only a port already in use.
-                        ' Chiudi_com_Click restores the buttons and settings, and the IsOpen test
-                        ' below then shows the "already opened" message.
+                        ' Chiudi_com_Click restores the buttons and settings, and the error text
+                        ' is shown before leaving.
                         comopen3 = False
                         Call Chiudi_com_Click(Me, EventArgs.Empty)
+                        MsgBox(ex.Message, MsgBoxStyle.Critical)
+                        Exit Sub
                     End Try
 
                     If SerialPort1.IsOpen = True Then
@@ -704,13 +708,14 @@ Public Class Form1
 
             Try
                 tcpClient = New System.Net.Sockets.TcpClient
-                ' BeginConnect runs asynchronously with no callback. Connected is checked only
-                ' once, after delay(150), so a connection that completes later is treated as
-                ' failed.
-                tcpClient.Client.BeginConnect(indirizzo_ip, porta_ip, Nothing, Me)
+                ' BeginConnect runs asynchronously with no callback. Connected is checked after
+                ' delay(150) and, if not yet set, after waiting up to the time_com time-out for
+                ' the attempt to finish.
+                Dim attesa As IAsyncResult = tcpClient.Client.BeginConnect(indirizzo_ip, porta_ip, Nothing, Me)
 
                 'Wait Connection
                 delay(150)
+                If Not tcpClient.Client.Connected Then attesa.AsyncWaitHandle.WaitOne(CInt(Val(time_com.Text)))
 
                 ' if the pc is already connected to the server 
                 If tcpClient.Client.Connected Then
@@ -756,15 +761,17 @@ Public Class Form1
         ' While a connection is held these settings stay locked; Chiudi_com_Click enables them
         ' again. Because porta is locked too, abilita_tcp cannot change while a port or socket is
         ' open.
-        time_com.Enabled = False
-        delay_poll.Enabled = False
-        vel_porta.Enabled = False
-        tipo_modbus.Enabled = False
-        data_bit.Enabled = False
-        stop_porta.Enabled = False
-        parita.Enabled = False
-        porta.Enabled = False
-        refresh_porta.Enabled = False
+        If (abilita_tcp = False AndAlso SerialPort1.IsOpen) OrElse (abilita_tcp = True AndAlso tcpClient IsNot Nothing AndAlso tcpClient.Client IsNot Nothing AndAlso tcpClient.Client.Connected) Then
+            time_com.Enabled = False
+            delay_poll.Enabled = False
+            vel_porta.Enabled = False
+            tipo_modbus.Enabled = False
+            data_bit.Enabled = False
+            stop_porta.Enabled = False
+            parita.Enabled = False
+            porta.Enabled = False
+            refresh_porta.Enabled = False
+        End If
 
     End Sub
 
