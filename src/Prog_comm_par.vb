@@ -130,9 +130,9 @@ Public Class Prog_comm_par
             ' frames therefore go to address_comando, not to the new address typed in txt_add.
             .indirizzo_ter = address_comando
             ' Val returns 0 for non-numeric text, which the range check then rejects. A fraction
-            ' is rounded when stored in the UInt16, and text outside 0 to 65535 raises
-            ' OverflowException before the check is reached.
-            add = Val(txt_add.Text.ToString)
+            ' is rounded when stored in the UInt16, and text outside 0 to 65535 is clamped to
+            ' that range, which the check then rejects.
+            add = Math.Min(Math.Max(Val(txt_add.Text.ToString), 0), 65535)
             If add < 1 Or add > 247 Then
                 If lingua_i Then
                     MsgBox("Errore: indirizzo deve essere incluso tra 1 e 247", MsgBoxStyle.Exclamation)
@@ -168,8 +168,10 @@ Public Class Prog_comm_par
                     temp = 0
                     ' Second write: the input or output type, built by programma_input from the
                     ' cmb_analog index.
-                    temp = cmb_analog.SelectedIndex
-                    programma_input(temp)
+                    If cmb_analog.SelectedIndex >= 0 Then
+                        temp = cmb_analog.SelectedIndex
+                        programma_input(temp)
+                    End If
                     crea_comando()
                     Device.controlla_dispositivo()
                     If controllo Then
@@ -243,7 +245,7 @@ Public Class Prog_comm_par
                                 ' Only the last write honours abilita_tcp. In TCP mode the old
                                 ' client socket is closed and a new connection is made for this
                                 ' one frame. Any exception from close, connect or send is caught
-                                ' and dropped, and seriale() still runs afterwards.
+                                ' and reported, and the write stops there.
                                 If abilita_tcp = False Then
                                     seriale()
                                     delay(500)
@@ -255,12 +257,18 @@ Public Class Prog_comm_par
                                         tcpClient.Client.Connect(indirizzo_ip, porta_ip)
                                         invia_tcp(comando.vettore_crc)
                                     Catch ex As Exception
+                                        If lingua_i = True Then
+                                            MsgBox("Errore di comunicazione TCP", MsgBoxStyle.Exclamation)
+                                        Else
+                                            MsgBox("TCP communication error", MsgBoxStyle.Exclamation)
+                                        End If
+                                        Exit Sub
                                     End Try
                                     delay(500)
                                     seriale()
                                 End If
-                                ' Reads the settings back after the last write. This runs whether
-                                ' or not the TCP send succeeded.
+                                ' Reads the settings back after the last write. This is skipped
+                                ' if the TCP send failed.
                                 Device.button_single_poll_Click(Me, EventArgs.Empty)
                             End If
                         End If
