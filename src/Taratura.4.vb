@@ -232,7 +232,8 @@ Partial Public Class Taratura
                 Exit Sub
             End Try
 
-            ' sel_cal needs a selection here. SelectedIndex -1 makes CByte throw, outside the Try.
+            ' sel_cal needs a selection in each block; with SelectedIndex -1 nothing is sent.
+            If sel_cal.SelectedIndex < 0 Then Exit Sub
             preset_cal(CByte(sel_cal.SelectedIndex), x)
             Seriale_calibratore.Close()
 
@@ -262,6 +263,7 @@ Partial Public Class Taratura
 
             End Try
 
+            If sel_cal.SelectedIndex < 0 Then Exit Sub
             ' The setting is wrapped between "REM" and "LOC" with 500 ms pauses on each side. Keep
             ' that order.
             Conf_calys("REM")
@@ -299,6 +301,7 @@ Partial Public Class Taratura
 
             End Try
 
+            If sel_cal.SelectedIndex < 0 Then Exit Sub
             Set_additel(x, CByte(sel_cal.SelectedIndex))
             delay(500)
             Seriale_additel.Close()
@@ -353,6 +356,7 @@ Partial Public Class Taratura
                 numero = numero * 100
         End Select
 
+        numero = Math.Round(numero, MidpointRounding.AwayFromZero)
 
         If numero < 0 Then
 
@@ -360,9 +364,9 @@ Partial Public Class Taratura
             ' type 5 scales to -125, becomes 4294967171, and is sent as 255, 255, 255, 131.
             numero = 4294967296 - (Math.Abs(numero))
 
-            ' data1 is the most significant byte. Int floors, so after the offset a fractional
-            ' remainder moves away from zero: -125.7 is sent as the pattern for -126. The value
-            ' must stay below 2^32, or CByte throws on data1.
+            ' data1 is the most significant byte. numero is already rounded to a whole count, so
+            ' -125.7 is sent as the pattern for -126. The value must stay below 2^32, or CByte
+            ' throws on data1.
             data1 = CByte(Int(numero / (Math.Pow(2, 24))))
             data2 = CByte(Int((numero - data1 * Math.Pow(2, 24)) / Math.Pow(2, 16)))
             data3 = CByte(Int((numero - (data1 * Math.Pow(2, 24) + data2 * Math.Pow(2, 16))) / Math.Pow(2, 8)))
@@ -538,15 +542,8 @@ Partial Public Class Taratura
 
                     If contatto Then
 
-                        Try
-
-                            ' A failed write is ignored, and the loop goes on with the next
-                            ' channel.
-                            Seriale_switch.Write(stringa)
-
-                        Catch ex As Exception
-
-                        End Try
+                        ' A failed write ends the call with the error box.
+                        Seriale_switch.Write(stringa)
 
                     End If
 
@@ -590,13 +587,7 @@ Partial Public Class Taratura
 
                     If contatto Then
 
-                        Try
-
-                            Seriale_switch.Write(stringa)
-
-                        Catch ex As Exception
-
-                        End Try
+                        Seriale_switch.Write(stringa)
 
                     End If
 
