@@ -67,12 +67,18 @@ Partial Public Class Taratura
         End Try
 
 
-        If txt_inp_MSC.SelectedIndex = 2 Then
-            valore_impostare = CDbl(txt_sens_MSC.Text.ToString())
-        Else
-            valore_impostare = CDbl(txt_sens_MSC.Text.ToString())
+        Try
+            If txt_inp_MSC.SelectedIndex = 2 Then
+                valore_impostare = CDbl(txt_sens_MSC.Text.ToString())
+            Else
+                valore_impostare = CDbl(txt_sens_MSC.Text.ToString())
 
-        End If
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Seriale_MSC.Close()
+            Exit Sub
+        End Try
 
         Set_misura_MSC(txt_inp_MSC.SelectedIndex, valore_impostare)
         Seriale_MSC.Close()
@@ -99,7 +105,12 @@ Partial Public Class Taratura
             Seriale_MSC.StopBits = IO.Ports.StopBits.One
             Seriale_MSC.Handshake = IO.Ports.Handshake.None
             Seriale_MSC.DtrEnable = False
-            Seriale_MSC.Open()
+            Try
+                Seriale_MSC.Open()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
+            End Try
         End If
 
         Chiudi_COM_MSC.Enabled = True
@@ -228,7 +239,7 @@ Partial Public Class Taratura
         Dim valore_exc As Single = 0
 
         valore_exc = CDbl(txt_vexc.Text.ToString())
-        valore_mis = CDbl(txt_sens_MSC.Text.ToString())
+        valore_mis = Val(txt_sens_MSC.Text.ToString())
 
         ' Sensitivity ratio is measured value over excitation, e.g. 12.5 / 5 gives "2.500". A zero
         ' excitation gives an infinite or NaN Single rather than an exception.
@@ -377,9 +388,9 @@ Ripeti:
 
             Seriale_additel.DiscardOutBuffer()
 
-            ' numero.ToString() follows the current culture, so the decimal separator in the sent
-            ' value can be a comma.
-            valore_set = "255:W:SVAL:" + set_value + vbCrLf
+            ' numero.ToString() follows the current culture, so its decimal separator is replaced
+            ' with a dot before the value is sent.
+            valore_set = "255:W:SVAL:" + set_value.Replace(System.Globalization.NumberFormatInfo.CurrentInfo.NumberDecimalSeparator, ".") + vbCrLf
             Seriale_additel.Write(valore_set)
 
             delay(100)
