@@ -174,8 +174,8 @@ Partial Public Class terminale_comunicazione
                 a = CSng(Val(start_r.Text.ToString))
                 ' Splits the start value into three bytes shown in st_l, n_reg_h and nreg_l: 70000
                 ' gives 1, 17 and 112 (65536 + 17*256 + 112). Only st_l is used from here on,
-                ' because n_reg_h and nreg_l are recomputed from the whole of a by the count split
-                ' below.
+                ' because n_reg_h and nreg_l are recomputed from the part of a below 65536 by the
+                ' count split below.
                 st_l.Text = (Int(a / (2 ^ 16))).ToString
                 n_reg_h.Text = (Int((a - (Val(st_l.Text) * 2 ^ 16)) / 256)).ToString
                 nreg_l.Text = (a - (Val(st_l.Text) * 2 ^ 16) - (Val(n_reg_h.Text) * 2 ^ 8)).ToString
@@ -197,6 +197,7 @@ Partial Public Class terminale_comunicazione
                     MsgBox("Errore: il valore inserito deve essere maggiore di 0", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
+                a = a - (Val(st_l.Text) * 2 ^ 16)
             End If
 
             'calcola numero registri o coil
@@ -385,13 +386,13 @@ Partial Public Class terminale_comunicazione
                         Exit Sub
                     End If
                 Else
-                    ' Over TCP any exception from sending or from seriale is discarded, and the
-                    ' code goes on to decode, gated only by problema.
+                    ' Over TCP any exception from sending or from seriale sets problema, so the
+                    ' reply is not decoded.
                     Try
                         invia_tcp(comando.vettore_crc)
                         seriale()
                     Catch ex As Exception
-
+                        problema = True
                     End Try
                 End If
                 ' puliamo tutti i check box prima di inserire quelli che si attivano
