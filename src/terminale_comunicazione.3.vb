@@ -6,8 +6,8 @@ Partial Public Class terminale_comunicazione
 
 
         ' Any runtime error here ends the handler at fine, including one raised inside
-        ' send_term_Click during the loop. The caption and menu are left as they were at that
-        ' moment.
+        ' send_term_Click during the loop. The caption and menu are restored to the stopped
+        ' state and the error is shown.
         On Error GoTo fine
         problema = False
         device_send = False
@@ -70,8 +70,14 @@ Partial Public Class terminale_comunicazione
             Application.DoEvents()
             Call send_term_Click(Me, System.EventArgs.Empty)
         End While
+        Exit Sub
 
 fine:
+        stop_misura = True
+        Form1.MenuStrip1.Enabled = True
+        start_comm.Text = "Start"
+        send_term.Enabled = True
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
 
@@ -699,7 +705,8 @@ fine:
         Dim end_t As Short = CShort(Val(end_test.Text))
         comando.indirizzo_ter = CByte(Val(addr.Text))
         comando.funzion_ter = 4
-        Sel_funz_combo.SelectedIndex = 3
+        Sel_funz_combo.SelectedIndex = 4
+        send_term.Enabled = True
         comando.start_low_ter = st_t
         comando.start_hi_ter = 0
         comando.n_reg_hi_ter = 0
