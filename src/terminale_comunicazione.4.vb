@@ -45,7 +45,7 @@ Partial Public Class terminale_comunicazione
         Label17.Text = "" : Label18.Text = "" : Label19.Text = "" : Label20.Text = "" : Label21.Text = "" : Label22.Text = "" : Label23.Text = ""
         Label24.Text = "" : Label25.Text = "" : Label26.Text = "" : Label27.Text = "" : Label28.Text = "" : Label29.Text = "" : Label30.Text = ""
         Label31.Text = "" : Label32.Text = "" : Label33.Text = "" : Label34.Text = "" : Label35.Text = "" : Label36.Text = "" : Label37.Text = ""
-        Label38.Text = "" : Label39.Text = "" : Label40.Text = ""
+        Label38.Text = "" : Label39.Text = "" : Label40.Text = "" : Label41.Text = ""
     End Sub
         ''' <summary>
         ''' Switches the panel to a raw byte view. All 32 value boxes are shown with fixed byte
