@@ -549,7 +549,7 @@ Partial Public Class terminale_comunicazione
     Private Sub btn_set_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_set.Click
         ' Val reads the leading number and ignores what follows, so "abc" and "" give 0 and are
         ' caught here, while "12abc" is taken as 12. A negative count is also caught here.
-        If Val(numero_r.Text) <= 0 Then
+        If Math.Round(Val(numero_r.Text)) <= 0 Then
             ' Only one message is shown. Italian wins if more than one flag is set. If none is
             ' set, no box appears, but the input is still rejected by the Exit Sub below.
             If lingua_i = True Then
