@@ -33,6 +33,18 @@ Public Class AvvioTests
             Assert.Contains("01 04 00 00", domanda.ToUpper())
             Assert.Contains("04 D2", risposta.ToUpper())
         Next
+
+        ' ASCII chosen before a socket is opened and closed: COM1 is then opened in ASCII all the same.
+        Ui(Sub() Forms.Form1.tipo_modbus.SelectedIndex = 1)
+        OpenModel(4, True)
+        Ui(Sub()
+               Forms.Form1.Chiudi_com.PerformClick()
+               Forms.Form1.porta.SelectedItem = "COM1"
+               Forms.Form1.Apri_porta.PerformClick()
+               Forms.Form1.Txt_response.Text = ""
+               Forms.Device.button_single_poll.PerformClick()
+           End Sub)
+        Assert.StartsWith(":", UiGet(Function() Forms.Form1.Txt_response.Text).Trim())
     End Sub
 
 End Class

@@ -89,6 +89,15 @@ Public Class DeviceTests
                           End Sub)
         Assert.Equal({"Error: address must be from 1 up to 247"}, messaggi)
         Assert.Equal(0, Slave.ReadRegs(1, 6, 1)(0))
+
+        ' A continuous read of a DAT3011 at 250 ends after the one message; Stop then puts the buttons back.
+        Apri(0)
+        messaggi = Ui(Sub()
+                          Forms.Device.true_add.Text = "250"
+                          Forms.Device.Button_continuos.PerformClick()
+                      End Sub, 20)
+        Assert.Equal({"Error: address must be from 1 up to 247"}, messaggi)
+        Ui(Sub() Forms.Device.Button_continuos.PerformClick())
     End Sub
 
     <Fact>

@@ -66,6 +66,9 @@ Public Class TaraturaStrumentiTests
         Assert.Empty(TestCal(Function() Forms.Taratura.scelta_mcal200, Function() Forms.Taratura.cmb_com_mcal, "COM5", 5, "-23.5"))
         Assert.Equal("9,15,0,64", Stato(MICROCAL, "tipo"))
         Assert.Equal("-235", Stato(MICROCAL, "valore"))
+        ' Type 1 scales by 10000: 0.57 comes to 5699.99... in Double and is sent as 5700.
+        Assert.Empty(TestCal(Function() Forms.Taratura.scelta_mcal200, Function() Forms.Taratura.cmb_com_mcal, "COM5", 1, "0.57"))
+        Assert.Equal("5700", Stato(MICROCAL, "valore"))
         Controllo(MICROCAL, "SET tamb 21.37")
         Assert.Equal((21.37F).ToString() & " °C", MisuraTemp())
     End Sub
@@ -75,6 +78,11 @@ Public Class TaraturaStrumentiTests
         ApriTaratura()
         Assert.Empty(TestCal(Function() Forms.Taratura.scelta_calys1200, Function() Forms.Taratura.cmb_com_calys, "COM8", 0, "250"))
         Assert.Equal({"100MV", "250 mV", "LOC"}, {Stato(CALYS, "SOUR:VOLT:RANG"), Stato(CALYS, "SOUR:VOLT"), Stato(CALYS, "remoto")})
+        ' 400 ohm is past the 400 ohm range, whatever range the value before chose.
+        For Each valore In {"399", "400"}
+            Assert.Empty(TestCal(Function() Forms.Taratura.scelta_calys1200, Function() Forms.Taratura.cmb_com_calys, "COM8", 3, valore))
+        Next
+        Assert.Equal("4000OHM,1mA", Stato(CALYS, "SOUR:RES:RANG"))
         Controllo(CALYS, "SET rjun 22.80")
         Assert.Equal("22.80", MisuraTemp())
     End Sub
