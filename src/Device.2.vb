@@ -1,4 +1,0 @@
-Partial Public Class Device
-    Inherits System.Windows.Forms.Form
-
-End Class
