@@ -82,7 +82,7 @@ Partial Public Class Device
             '------------------------
             '-----------------------Read output val parameters-----------------------
             '--------------------------------------------------------------------
-            If indice_pulsante = 1 Then
+            If indice_pulsante = Command.WRT_INPUT Then
 
                 ' These models take analog input types as 4-bit codes, two per byte. They are
                 ' written with function 16 from register 0x000A, one register for four channels
@@ -1057,7 +1057,7 @@ Partial Public Class Device
 
             '-------------------------------------------------------------------
             '--------------------------------------------------------------------
-            If indice_pulsante = 10 Then
+            If indice_pulsante = Command.SET_OFFCJC Then
                 'cjc
 
                 If dispositivo.disp <> "DAT1485" And dispositivo.disp <> "DAT2016" Then
@@ -1110,7 +1110,7 @@ Partial Public Class Device
             '------------------------
             '------------------read address setting-----------------------------
 
-            If indice_pulsante = 11 Then
+            If indice_pulsante = Command.WRT_INITADD Then
                 ' Val reads only a leading number with "." as the decimal point and gives 0 when
                 ' there is none, so such text fails the range check. 1 to 247 is the range the
                 ' Modbus standard allows for a single slave address.
@@ -1142,7 +1142,7 @@ Partial Public Class Device
             '-------------------------read parameters--------------------------------------
 
 
-            If indice_pulsante = 12 Then
+            If indice_pulsante = Command.WRT_COMMENT Then
 
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
 
@@ -1236,7 +1236,7 @@ Partial Public Class Device
             End If
             '-----------------------------------------------------------
             '--------------------pulsante name----------------------------
-            If indice_pulsante = 13 Then
+            If indice_pulsante = Command.WRT_NAME Then
                 ' The name is four characters sent with function 16 as two registers from 0x0003.
                 For i_ter = 1 To 4
                     letto(i_ter) = Mid(name_dev.Text, i_ter, 1)
@@ -1262,7 +1262,7 @@ Partial Public Class Device
             End If
 
             '--------------------watchdog timer---------------------------------
-            If indice_pulsante = 14 Then
+            If indice_pulsante = Command.WRT_WDTHR Then
                 ' The watchdog value goes unscaled into the low byte of the register chosen below.
                 prep1 = Val(wdt_timer_dev.Text.ToString)
                 If prep1 < 1 Or prep1 > 255 Then
@@ -1305,7 +1305,7 @@ Partial Public Class Device
             End If
             '---------------------------------
             'delay and comunication
-            If indice_pulsante = 15 Then
+            If indice_pulsante = Command.WRT_DELAY Then
                 prep1 = Val(delay_dev.Text.ToString)
                 If prep1 < 1 Or prep1 > 255 Then
                     If lingua_i Then
@@ -1349,7 +1349,7 @@ Partial Public Class Device
 
             '--------------------------------------------------------------
             'LED_EV
-            If indice_pulsante = 16 Then
+            If indice_pulsante = Command.PUP_EV Then
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
                     ' The button colour is the only record of the state. Gray switches to red and
                     ' sends ON; red switches to gray and sends OFF. Any other colour leaves prep1
@@ -1415,7 +1415,7 @@ Partial Public Class Device
 
             'LED WDT
 
-            If indice_pulsante = 17 Then
+            If indice_pulsante = Command.WDT_EV Then
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
                     If WDT_EV_p.BackColor = Color.Gray Then
                         WDT_EV_p.BackColor = Color.Red
@@ -1469,7 +1469,7 @@ Partial Public Class Device
 
 
             'enable wdt
-            If indice_pulsante = 18 Then
+            If indice_pulsante = Command.WDT_EN Then
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
                     If WDT_EN_p.BackColor = Color.Gray Then
                         WDT_EN_p.BackColor = Color.Red
@@ -1519,7 +1519,7 @@ Partial Public Class Device
 
             '-----------------------------
             'write parameter of input and output analog
-            If indice_pulsante = 19 Then
+            If indice_pulsante = Command.WRT_SYNC Then
                 'write o
 
                 Select Case dispositivo.disp
@@ -1701,7 +1701,7 @@ Partial Public Class Device
 
             '--------------------------------
             'LED_wdt_en
-            If indice_pulsante = 20 Then
+            If indice_pulsante = Command.CNG_DOUT0 Then
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
                     If B_dig_out0.BackColor = Color.Gray Then
                         B_dig_out0.BackColor = Color.Red
@@ -1764,7 +1764,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 21 Then
+            If indice_pulsante = Command.CNG_DOUT1 Then
                 'SCRIVERE digit 1
 
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
@@ -1815,7 +1815,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 22 Then
+            If indice_pulsante = Command.CNG_DOUT2 Then
                 'SCRIVERE digit 2
 
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
@@ -1861,7 +1861,7 @@ Partial Public Class Device
             End If
 
 
-            If indice_pulsante = 23 Then
+            If indice_pulsante = Command.CNG_DOUT3 Then
                 'SCRIVERE digit 3
 
                 If B_dig_out3.BackColor = Color.Gray Then
@@ -1889,7 +1889,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 24 Then
+            If indice_pulsante = Command.CNG_DOUT4 Then
                 'SCRIVERE digit 4
 
                 If B_dig_out4.BackColor = Color.Gray Then
@@ -1915,7 +1915,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 25 Then
+            If indice_pulsante = Command.CNG_DOUT5 Then
                 'SCRIVERE digit 5
 
                 If B_dig_out5.BackColor = Color.Gray Then
@@ -1941,7 +1941,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 26 Then
+            If indice_pulsante = Command.CNG_DOUT6 Then
                 'SCRIVERE digit 6
 
                 If B_dig_out6.BackColor = Color.Gray Then
@@ -1969,7 +1969,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 27 Then
+            If indice_pulsante = Command.CNG_DOUT7 Then
                 'SCRIVERE digit 7
                 If B_dig_out7.BackColor = Color.Gray Then
                     B_dig_out7.BackColor = Color.Red
@@ -1995,7 +1995,7 @@ Partial Public Class Device
             End If
 
             'scrivo valore PDK
-            If indice_pulsante = 28 Or indice_pulsante = 29 Then 'btn update alarm
+            If indice_pulsante = Command.WRT_PUP Or indice_pulsante = Command.WRT_SAFE Then 'btn update alarm
 
                 If dispositivo.disp <> "DAT3116" Then
 
@@ -2023,18 +2023,18 @@ Partial Public Class Device
                         ' byte.
                         .funzion_ter = 15
                         .start_hi_ter = &H0
-                        If indice_pulsante = 28 Then
+                        If indice_pulsante = Command.WRT_PUP Then
 
                             .start_low_ter = &H2 'pup
                         End If
-                        If indice_pulsante = 29 Then
+                        If indice_pulsante = Command.WRT_SAFE Then
                             .start_low_ter = &H0 'SAFE
                         End If
 
                         .n_reg_hi_ter = &H0
                         .n_reg_low_ter = &H2
                         .byte_count_ter = &H1
-                        If indice_pulsante = 28 Then
+                        If indice_pulsante = Command.WRT_PUP Then
 
 
                             ' In the one data byte of this two-coil write, field values 1 and 2
@@ -2051,7 +2051,7 @@ Partial Public Class Device
                                 .bite_val(0) = prep1
                             End If
                         End If
-                        If indice_pulsante = 29 Then
+                        If indice_pulsante = Command.WRT_SAFE Then
                             If prep2 = &H1 Then
                                 .bite_val(0) = &H2
 
@@ -2069,7 +2069,7 @@ Partial Public Class Device
 
                     ' DAT3116 keeps power-up at register 0x000D and safe at 0x000B. The value from
                     ' the _B field goes in the high byte and the first field in the low byte.
-                    If indice_pulsante = 28 Then
+                    If indice_pulsante = Command.WRT_PUP Then
                         'pup
                         hextodec(pup_value.Text.ToString, 2)
                         prep2 = valore_decimale
@@ -2084,7 +2084,7 @@ Partial Public Class Device
 
                     End If
 
-                    If indice_pulsante = 29 Then
+                    If indice_pulsante = Command.WRT_SAFE Then
                         'safe
                         hextodec(safe_value.Text.ToString, 2)
                         prep2 = valore_decimale
@@ -2104,7 +2104,7 @@ Partial Public Class Device
             'update safe value
             '-----------------------------------
             'lettura stato dig_out e digin
-            If indice_pulsante = 30 Then 'btn_dout
+            If indice_pulsante = Command.CL_ENC_RE Then 'btn_dout
                 prep1 = 0
                 Select Case dispositivo.disp
                     Case "DAT3010"
@@ -2166,7 +2166,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 31 Then 'btn_din
+            If indice_pulsante = Command.CL_ENC_FA Then 'btn_din
                 prep1 = 0
                 Select Case dispositivo.disp
                     Case "DAT3010"
@@ -2215,7 +2215,7 @@ Partial Public Class Device
             End If
             '-----------------------------------
 
-            If indice_pulsante = 32 Then
+            If indice_pulsante = Command.WRT_TIM_ADDR Then
                 c = Val(true_add.Text)
                 .indirizzo_ter = &HFF
                 prep1 = 0
@@ -2229,7 +2229,7 @@ Partial Public Class Device
             '--------------------------------
             'stato abilitazione enc 0...7
 
-            If indice_pulsante = 33 Then
+            If indice_pulsante = Command.ENC_0 Then
                 ' Enc0 to Enc7 map to coils 0x08 to 0x0F, which is the button code minus 25.
                 If Enc0.Checked = True Then
 
@@ -2252,7 +2252,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 34 Then
+            If indice_pulsante = Command.ENC_1 Then
                 If Enc1.Checked = True Then
 
                     prep1 = 255
@@ -2276,7 +2276,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 35 Then
+            If indice_pulsante = Command.ENC_2 Then
                 If Enc2.Checked = True Then
 
                     prep1 = 255
@@ -2300,7 +2300,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 36 Then
+            If indice_pulsante = Command.ENC_3 Then
                 If Enc3.Checked = True Then
 
                     prep1 = 255
@@ -2324,7 +2324,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 37 Then
+            If indice_pulsante = Command.ENC_4 Then
                 If Enc4.Checked = True Then
 
                     prep1 = 255
@@ -2348,7 +2348,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 38 Then
+            If indice_pulsante = Command.ENC_5 Then
                 If Enc5.Checked = True Then
 
                     prep1 = 255
@@ -2372,7 +2372,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 39 Then
+            If indice_pulsante = Command.ENC_6 Then
                 If Enc6.Checked = True Then
 
                     prep1 = 255
@@ -2396,7 +2396,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 40 Then
+            If indice_pulsante = Command.ENC_7 Then
                 If Enc7.Checked = True Then
 
                     prep1 = 255
@@ -2421,7 +2421,7 @@ Partial Public Class Device
             End If
 
 
-            If indice_pulsante = 41 Then 'update digit
+            If indice_pulsante = Command.RES_COUNTERS Then 'update digit
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
 
                     prep1 = 0
@@ -2459,7 +2459,7 @@ Partial Public Class Device
             '------------------------
             'ril allarme ambientale 0
 
-            If indice_pulsante = 42 Then
+            If indice_pulsante = Command.WRT_RES_COUNT_0 Then
                 ' A_res_c0 to A_res_c4 map to coils 0x03 to 0x07, which is the button code minus
                 ' 39.
                 If A_res_c0.Checked = True Then
@@ -2488,7 +2488,7 @@ Partial Public Class Device
 
             'ril allarme ambientale 1
 
-            If indice_pulsante = 43 Then
+            If indice_pulsante = Command.WRT_RES_COUNT_1 Then
                 If A_res_c1.Checked = True Then
 
                     prep1 = 255
@@ -2514,7 +2514,7 @@ Partial Public Class Device
 
             'ril allarme ambientale 2
 
-            If indice_pulsante = 44 Then
+            If indice_pulsante = Command.WRT_RES_COUNT_2 Then
                 If A_res_c2.Checked = True Then
 
                     prep1 = 255
@@ -2540,7 +2540,7 @@ Partial Public Class Device
 
             'ril allarme ambientale 3
 
-            If indice_pulsante = 45 Then
+            If indice_pulsante = Command.WRT_RES_COUNT_3 Then
                 If A_res_c3.Checked = True Then
 
                     prep1 = 255
@@ -2566,7 +2566,7 @@ Partial Public Class Device
 
             'ril allarme ambientale 4
 
-            If indice_pulsante = 46 Then
+            If indice_pulsante = Command.WRT_RES_COUNT_4 Then
                 If A_res_c4.Checked = True Then
 
                     prep1 = 255
@@ -2592,7 +2592,7 @@ Partial Public Class Device
             '----------------------------------------
             '--------------------------write data 1485-1486-2014-2015-2016----------------------------------------
 
-            If indice_pulsante = 47 Then
+            If indice_pulsante = Command.WRT_CH_ENA Then
 
 
                 If dispositivo.disp <> "DAT1485" And dispositivo.disp <> "DAT2016" And dispositivo.disp <> "DAT2014" And dispositivo.disp <> "DAT2015" Then
@@ -2658,7 +2658,7 @@ Partial Public Class Device
             End If
             '----------------
 
-            If indice_pulsante = 48 Then
+            If indice_pulsante = Command.WRT_OUT0 Then
 
                 ' Channel values ×1000 with no negative step. 2.5 gives 2500, which is high 9 and
                 ' low 196.
@@ -2685,7 +2685,7 @@ Partial Public Class Device
             End If
 
 
-            If indice_pulsante = 49 Then
+            If indice_pulsante = Command.WRT_OUT1 Then
                 prep1 = Misura_1.Text.ToString * 1000
 
                 .funzion_ter = 6
@@ -2711,7 +2711,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 50 Then
+            If indice_pulsante = Command.WRT_OUT2 Then
                 prep1 = Misura_2.Text.ToString * 1000
 
                 .funzion_ter = 6
@@ -2731,7 +2731,7 @@ Partial Public Class Device
                 .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
             End If
 
-            If indice_pulsante = 51 Then
+            If indice_pulsante = Command.WRT_OUT3 Then
                 prep1 = Misura_3.Text.ToString * 1000
 
                 .funzion_ter = 6
@@ -2753,7 +2753,7 @@ Partial Public Class Device
             End If
 
 
-            If indice_pulsante = 52 Then
+            If indice_pulsante = Command.WRT_OUT4 Then
 
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
                     If dispositivo.disp <> "DAT3010" Then
@@ -2811,7 +2811,7 @@ Partial Public Class Device
                 End If
             End If
 
-            If indice_pulsante = 53 Then
+            If indice_pulsante = Command.WRT_OUT5 Then
 
                 If dispositivo.disp <> "DAT3011" And dispositivo.disp <> "DAT3012" Then
 
@@ -2854,7 +2854,7 @@ Partial Public Class Device
             End If
 
 
-            If indice_pulsante = 54 Then
+            If indice_pulsante = Command.WRT_OUT6 Then
                 prep1 = Misura_6.Text.ToString * 1000
                 .funzion_ter = 6
                 .start_hi_ter = &H0
@@ -2874,7 +2874,7 @@ Partial Public Class Device
                 .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
             End If
 
-            If indice_pulsante = 55 Then
+            If indice_pulsante = Command.WRT_OUT7 Then
                 prep1 = Misura_7.Text.ToString * 1000
                 .funzion_ter = 6
                 .start_hi_ter = &H0
@@ -2898,7 +2898,7 @@ Partial Public Class Device
 
 
             '-------------------write out allarme------------------
-            If indice_pulsante = 56 Then
+            If indice_pulsante = Command.WRT_ALARM Then
                 'out_alarm
                 If out_alarm.Checked = True Then
                     prep1 = &H0
@@ -2914,10 +2914,10 @@ Partial Public Class Device
 
             'rewrite offset ingressi 1485-2016
             'update
-            If indice_pulsante = 57 Or indice_pulsante = 58 Or indice_pulsante = 59 Or indice_pulsante = 60 Then
+            If indice_pulsante = Command.WRT_3024iso_PUP_0 Or indice_pulsante = Command.WRT_3024iso_PUP_1 Or indice_pulsante = Command.WRT_3024iso_PUP_2 Or indice_pulsante = Command.WRT_3024iso_PUP_3 Then
                 Select Case dispositivo.disp
                     Case "DAT3010"
-                        If indice_pulsante = 57 Then 'btn 1
+                        If indice_pulsante = Command.WRT_3024iso_PUP_0 Then 'btn 1
                             ' DAT3010 scales by the input type in Cmb_inputtype0 for all four
                             ' buttons: indexes 0, 5 and 6 use ×1000, indexes 1 and 2 use ×100, and
                             ' all others ×10. The registers are 0x0014 to 0x0017.
@@ -2932,7 +2932,7 @@ Partial Public Class Device
                             .start_low_ter = &H14
 
                         End If
-                        If indice_pulsante = 58 Then 'btn_02
+                        If indice_pulsante = Command.WRT_3024iso_PUP_1 Then 'btn_02
                             Select Case Cmb_inputtype0.SelectedIndex
                                 Case 0, 5, 6
                                     prep1 = Sync_1.Text.ToString * 1000
@@ -2945,7 +2945,7 @@ Partial Public Class Device
 
 
                         End If
-                        If indice_pulsante = 59 Then 'btn_03
+                        If indice_pulsante = Command.WRT_3024iso_PUP_2 Then 'btn_03
                             Select Case Cmb_inputtype0.SelectedIndex
                                 Case 0, 5, 6
                                     prep1 = Sync_2.Text.ToString * 1000
@@ -2957,7 +2957,7 @@ Partial Public Class Device
                             .start_low_ter = &H16
 
                         End If
-                        If indice_pulsante = 60 Then 'btn_04
+                        If indice_pulsante = Command.WRT_3024iso_PUP_3 Then 'btn_04
                             Select Case Cmb_inputtype0.SelectedIndex
                                 Case 0, 5, 6
                                     prep1 = Sync_3.Text.ToString * 1000
@@ -2970,7 +2970,7 @@ Partial Public Class Device
 
                         End If
                     Case "DAT3025"
-                        If indice_pulsante = 57 Then 'btn 1
+                        If indice_pulsante = Command.WRT_3024iso_PUP_0 Then 'btn 1
                             ' DAT3025 values are sent unscaled, and negative ones are converted
                             ' here with +65536.
                             prep1 = Sync_0.Text.ToString
@@ -2984,7 +2984,7 @@ Partial Public Class Device
                             .start_low_ter = &H15
 
                         End If
-                        If indice_pulsante = 58 Then 'btn_02
+                        If indice_pulsante = Command.WRT_3024iso_PUP_1 Then 'btn_02
                             prep1 = Sync_1.Text.ToString
                             If prep1 < 0 Then
                                 prep1 = 65536 + prep1
@@ -2994,7 +2994,7 @@ Partial Public Class Device
 
 
                         End If
-                        If indice_pulsante = 59 Then 'btn_03
+                        If indice_pulsante = Command.WRT_3024iso_PUP_2 Then 'btn_03
                             prep1 = Sync_2.Text.ToString
                             If prep1 < 0 Then
                                 prep1 = 65536 + prep1
@@ -3003,7 +3003,7 @@ Partial Public Class Device
                             .start_low_ter = &H17
 
                         End If
-                        If indice_pulsante = 60 Then 'btn_04
+                        If indice_pulsante = Command.WRT_3024iso_PUP_3 Then 'btn_04
                             prep1 = Sync_3.Text.ToString
                             If prep1 < 0 Then
                                 prep1 = 65536 + prep1
@@ -3013,7 +3013,7 @@ Partial Public Class Device
 
                         End If
                     Case Else
-                        If indice_pulsante = 57 Then 'btn 1
+                        If indice_pulsante = Command.WRT_3024iso_PUP_0 Then 'btn 1
                             prep1 = Sync_0.Text.ToString * 1000
                             ' Other models pick the register by the channel's type: index 0 uses
                             ' 0x16 plus the channel, any other index 0x1E plus the channel.
@@ -3029,7 +3029,7 @@ Partial Public Class Device
                                 Exit Sub
                             End If
                         End If
-                        If indice_pulsante = 58 Then 'btn_02
+                        If indice_pulsante = Command.WRT_3024iso_PUP_1 Then 'btn_02
                             prep1 = Sync_1.Text.ToString * 1000
 
                             If Cmb_inputtype1.SelectedIndex = 0 Then
@@ -3044,7 +3044,7 @@ Partial Public Class Device
                                 Exit Sub
                             End If
                         End If
-                        If indice_pulsante = 59 Then 'btn_03
+                        If indice_pulsante = Command.WRT_3024iso_PUP_2 Then 'btn_03
                             prep1 = Sync_2.Text.ToString * 1000
                             If Cmb_inputtype2.SelectedIndex = 0 Then
                                 .start_low_ter = &H18
@@ -3058,7 +3058,7 @@ Partial Public Class Device
                                 Exit Sub
                             End If
                         End If
-                        If indice_pulsante = 60 Then 'btn_04
+                        If indice_pulsante = Command.WRT_3024iso_PUP_3 Then 'btn_04
                             prep1 = Sync_3.Text.ToString * 1000
                             If Cmb_inputtype3.SelectedIndex = 0 Then
                                 .start_low_ter = &H19
@@ -3095,8 +3095,8 @@ Partial Public Class Device
             End If
 
             'update valure sicurezza 3024isos e digit sicurezza 3011-3012
-            If indice_pulsante = 61 Or indice_pulsante = 62 Or indice_pulsante = 63 Or indice_pulsante = 64 Then
-                If indice_pulsante = 61 Then 'btn 1
+            If indice_pulsante = Command.WRT_3024iso_PUP_SAFE_0 Or indice_pulsante = Command.WRT_3024iso_PUP_SAFE_1 Or indice_pulsante = Command.WRT_3024iso_PUP_SAFE_2 Or indice_pulsante = Command.WRT_3024iso_PUP_SAFE_3 Then
+                If indice_pulsante = Command.WRT_3024iso_PUP_SAFE_0 Then 'btn 1
 
                     ' Safe values are ×1000 and go to 0x26 plus the channel for type index 0, or
                     ' 0x2E plus the channel otherwise.
@@ -3112,7 +3112,7 @@ Partial Public Class Device
                         Exit Sub
                     End If
                 End If
-                If indice_pulsante = 62 Then 'btn_02
+                If indice_pulsante = Command.WRT_3024iso_PUP_SAFE_1 Then 'btn_02
 
                     prep1 = Safe_1_3024iso.Text.ToString * 1000
                     If Cmb_inputtype1.SelectedIndex = 0 Then
@@ -3127,7 +3127,7 @@ Partial Public Class Device
                         Exit Sub
                     End If
                 End If
-                If indice_pulsante = 63 Then 'btn_03
+                If indice_pulsante = Command.WRT_3024iso_PUP_SAFE_2 Then 'btn_03
                     prep1 = Safe_2_3024iso.Text.ToString * 1000
                     If Cmb_inputtype2.SelectedIndex = 0 Then
                         .start_low_ter = &H28
@@ -3140,7 +3140,7 @@ Partial Public Class Device
                         Exit Sub
                     End If
                 End If
-                If indice_pulsante = 64 Then 'btn_04
+                If indice_pulsante = Command.WRT_3024iso_PUP_SAFE_3 Then 'btn_04
                     prep1 = Safe_3_3024iso.Text.ToString * 1000
                     If Cmb_inputtype3.SelectedIndex = 0 Then
                         .start_low_ter = &H29
@@ -3165,7 +3165,7 @@ Partial Public Class Device
             ' On DAT3010 they follow below. On other models these buttons change nothing in
             ' comando.
             If dispositivo.disp = "DAT3011" Or dispositivo.disp = "DAT3012" Then
-                If indice_pulsante = 65 Then 'btn mx 1
+                If indice_pulsante = Command.WRT_3011_PUP_0 Then 'btn mx 1
 
                     prep1 = Sync_4.Text.ToString * 1000
                     .funzion_ter = 6
@@ -3175,7 +3175,7 @@ Partial Public Class Device
                     .n_reg_hi_ter = Int(prep1 / 256)
                     .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
                 End If
-                If indice_pulsante = 66 Then 'btn mx 2
+                If indice_pulsante = Command.WRT_3011_PUP_1 Then 'btn mx 2
 
                     prep1 = Sync_5.Text.ToString * 1000
                     .funzion_ter = 6
@@ -3185,7 +3185,7 @@ Partial Public Class Device
                     .n_reg_hi_ter = Int(prep1 / 256)
                     .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
                 End If
-                If indice_pulsante = 67 Then 'btn main 1
+                If indice_pulsante = Command.WRT_3011_PUP_SAFE_0 Then 'btn main 1
 
                     prep1 = txt_safe_3011_0.Text.ToString * 1000
                     .funzion_ter = 6
@@ -3195,7 +3195,7 @@ Partial Public Class Device
                     .n_reg_hi_ter = Int(prep1 / 256)
                     .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
                 End If
-                If indice_pulsante = 68 Then 'btn main 2
+                If indice_pulsante = Command.WRT_3011_PUP_SAFE_1 Then 'btn main 2
 
                     prep1 = txt_safe_3011_1.Text.ToString * 1000
                     .funzion_ter = 6
@@ -3212,7 +3212,7 @@ Partial Public Class Device
             ' the +65536 step for negative values.
             If dispositivo.disp = "DAT3010" Then
 
-                If indice_pulsante = 65 Then 'btn mx 1
+                If indice_pulsante = Command.WRT_3011_PUP_0 Then 'btn mx 1
                     Select Case Cmb_inputtype0.SelectedIndex
                         Case 0, 5, 6
                             prep1 = Sync_4.Text.ToString * 1000
@@ -3233,7 +3233,7 @@ Partial Public Class Device
                         .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
                     End If
                 End If
-                If indice_pulsante = 66 Then 'btn mx 2
+                If indice_pulsante = Command.WRT_3011_PUP_1 Then 'btn mx 2
                     Select Case Cmb_inputtype0.SelectedIndex
                         Case 0, 5, 6
                             prep1 = Sync_5.Text.ToString * 1000
@@ -3254,7 +3254,7 @@ Partial Public Class Device
                         .n_reg_low_ter = prep1 - .n_reg_hi_ter * 256
                     End If
                 End If
-                If indice_pulsante = 67 Then 'btn main 1
+                If indice_pulsante = Command.WRT_3011_PUP_SAFE_0 Then 'btn main 1
                     Select Case Cmb_inputtype0.SelectedIndex
                         Case 0, 5, 6
                             prep1 = txt_safe_3011_0.Text.ToString * 1000
@@ -3281,7 +3281,7 @@ Partial Public Class Device
 
             '------------------------------------------------------------
             'controllo indirizzo
-            If Not (indice_pulsante = 19 Or indice_pulsante = 32) Then
+            If Not (indice_pulsante = Command.WRT_SYNC Or indice_pulsante = Command.WRT_TIM_ADDR) Then
                 ' The address check runs after the request fields are filled, so it covers both
                 ' the address set at the top and the collaudo substitution. Buttons 19 and 32 are
                 ' exempt because block 32 and 19's Case Else send to address 0xFF, which lies outside
@@ -3303,7 +3303,7 @@ Partial Public Class Device
             End If
 
             ' Outputs 8 to 15 use coils 0x10 to 0x17 on every model.
-            If indice_pulsante = 69 Then
+            If indice_pulsante = Command.CNG_DOUT8 Then
                 'SCRIVERE digit 8
 
                 If B_dig_out8.BackColor = Color.Gray Then
@@ -3328,7 +3328,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 70 Then
+            If indice_pulsante = Command.CNG_DOUT9 Then
                 'SCRIVERE digit 9
 
                 If B_dig_out9.BackColor = Color.Gray Then
@@ -3353,7 +3353,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 71 Then
+            If indice_pulsante = Command.CNG_DOUT10 Then
                 'SCRIVERE digit 10
 
                 If B_dig_out10.BackColor = Color.Gray Then
@@ -3378,7 +3378,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 72 Then
+            If indice_pulsante = Command.CNG_DOUT11 Then
                 'SCRIVERE digit 11
 
                 If B_dig_out11.BackColor = Color.Gray Then
@@ -3403,7 +3403,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 73 Then
+            If indice_pulsante = Command.CNG_DOUT12 Then
                 'SCRIVERE digit 12
 
                 If B_dig_out12.BackColor = Color.Gray Then
@@ -3428,7 +3428,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 74 Then
+            If indice_pulsante = Command.CNG_DOUT13 Then
                 'SCRIVERE digit 13
 
                 If B_dig_out13.BackColor = Color.Gray Then
@@ -3453,7 +3453,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 75 Then
+            If indice_pulsante = Command.CNG_DOUT14 Then
                 'SCRIVERE digit 14
 
                 If B_dig_out14.BackColor = Color.Gray Then
@@ -3478,7 +3478,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 76 Then
+            If indice_pulsante = Command.CNG_DOUT15 Then
                 'SCRIVERE digit 15
 
                 If B_dig_out15.BackColor = Color.Gray Then
@@ -3503,7 +3503,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 77 Then
+            If indice_pulsante = Command.RESET_MAIN Then
                 'SCRIVERE digit 4 del 3024
 
                 If BR_4.BackColor = Color.Gray Then
@@ -3528,7 +3528,7 @@ Partial Public Class Device
 
             'write version of dev when dev is load
             'scrivo versione
-            If indice_pulsante = 78 Then
+            If indice_pulsante = Command.OFF_FRMWR Then
 
 
                 For ingr = 1 To 4
@@ -3555,7 +3555,7 @@ Partial Public Class Device
 
             '--------------------------------------
             'chk_comp_cjc
-            If indice_pulsante = 79 Then
+            If indice_pulsante = Command.COMP_CJC Then
                 ' CJC compensation is coil 0x000B on DAT1485 and DAT2016, with the label showing
                 ' Int or Ext. On DAT3025 it is coil 0x000C, labelled ON or OFF. Other models leave
                 ' comando unchanged here.
@@ -3598,7 +3598,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 80 Then 'btn_set_vecc_3025
+            If indice_pulsante = Command.SET_VEXC Then 'btn_set_vecc_3025
                 ' Index 0 sends OFF and index 1 ON to coil 0x000B. Any other index leaves prep1 at
                 ' 0.
                 If cmb_sel_vecc_3025.SelectedIndex = 0 Then
@@ -3613,7 +3613,7 @@ Partial Public Class Device
                 .n_reg_low_ter = &H0
             End If
 
-            If indice_pulsante = 81 Then 'btn_abil_soglie
+            If indice_pulsante = Command.EN_AL Then 'btn_abil_soglie
                 If chk_abil_soglie.Checked = False Then
                     prep1 = 0
                 ElseIf chk_abil_soglie.Checked = True Then
@@ -3626,7 +3626,7 @@ Partial Public Class Device
                 .n_reg_low_ter = &H0
             End If
 
-            If indice_pulsante = 82 Then 'btn_pup_3025'3025
+            If indice_pulsante = Command.WRT_3025_PUP Then 'btn_pup_3025'3025
 
                 If btn_pup_3025.BackColor = Color.Gray Then
                     btn_pup_3025.BackColor = Color.Red
@@ -3644,7 +3644,7 @@ Partial Public Class Device
                 .n_reg_low_ter = &H0
             End If
 
-            If indice_pulsante = 83 Then 'btn_safe_3025
+            If indice_pulsante = Command.WRT_3025_PUP_SAFE Then 'btn_safe_3025
                 If btn_safe_3025.BackColor = Color.Gray Then
                     btn_safe_3025.BackColor = Color.Red
                     prep1 = 255
@@ -3660,7 +3660,7 @@ Partial Public Class Device
                 .n_reg_low_ter = &H0
 
             End If
-            If indice_pulsante = 84 Then 'txt_set
+            If indice_pulsante = Command.SCRIVI_SOGLIE_FULL Then 'txt_set
                 ' Sent unscaled and without the negative step. 1000 gives high 3 and low 232 in
                 ' register 0x000F.
                 prep1 = txt_set.Text
@@ -3672,7 +3672,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 85 Then 'txt_ril
+            If indice_pulsante = Command.SCRIVI_SOGLIE_REL Then 'txt_ril
                 ' Same as txt_set, written to register 0x0010.
                 prep1 = txt_ril.Text
                 .funzion_ter = 6
@@ -3683,7 +3683,7 @@ Partial Public Class Device
 
             End If
 
-            If indice_pulsante = 86 Then 'txt_delay_3025
+            If indice_pulsante = Command.SCRIVI_DEL_SOGLIE Then 'txt_delay_3025
                 prep1 = txt_dels.Text
                 ' Seconds become milliseconds. 1.5 gives 1500, which is high 5 and low 220.
                 ' Anything under 200 ms (0.2 s) stops the write. The register is 0x0011.
@@ -3710,7 +3710,7 @@ Partial Public Class Device
             End If
 
 
-            If indice_pulsante = 87 Then 'Min_max
+            If indice_pulsante = Command.SCRIVI_MINMAX1 Then 'Min_max
                 ' Exactly one of the two must be checked. Both or neither leaves prep1 at 0, so
                 ' coil 0x0039 is turned off.
                 If btn_min.Checked = True And btn_max.Checked = False Then
@@ -3726,7 +3726,7 @@ Partial Public Class Device
             End If
 
             'update offset cjc ch1
-            If indice_pulsante = 88 Then
+            If indice_pulsante = Command.SET_OFFCJC_ch1 Then
 
                 ' The channel 1 CJC offset is ×10 into register 0x000D. -0.3 gives -3, which
                 ' becomes 65533: high 255, low 253.
@@ -3747,7 +3747,7 @@ Partial Public Class Device
             End If
 
             'update abilita compnesazione cjc ch1
-            If indice_pulsante = 89 Then
+            If indice_pulsante = Command.COMP_CJC_ch1 Then
                 ' Channel 1 compensation is coil 0x000C. Red means Int and gray means Ext.
                 If chk_comp_cjc_ch1.BackColor = Color.Gray Then
                     chk_comp_cjc_ch1.BackColor = Color.Red
@@ -3769,7 +3769,7 @@ Partial Public Class Device
             End If
 
             'update offset ingresso 
-            If indice_pulsante = 90 Then
+            If indice_pulsante = Command.WRT_OFF_STRAIN_ch1 Then
 
                 ' The scale follows tipo(1). Codes 22 and 23 are not listed here, unlike button
                 ' 47, so they leave scala_cjc at 0 and 0 is written to 0x0013.
@@ -3859,7 +3859,7 @@ Partial Public Class Device
                 End If
                 ' true_add gets c back after the sends to address 0xFF: button 32 and button 19's
                 ' Case Else branch, that is, on models other than DAT3022, DAT3024 and DAT3028.
-                If indice_pulsante = 32 Or (indice_pulsante = 19 And Not dispositivo.disp = "DAT3022" And Not dispositivo.disp = "DAT3024" And Not dispositivo.disp = "DAT3028") Then
+                If indice_pulsante = Command.WRT_TIM_ADDR Or (indice_pulsante = Command.WRT_SYNC And Not dispositivo.disp = "DAT3022" And Not dispositivo.disp = "DAT3024" And Not dispositivo.disp = "DAT3028") Then
                     true_add.Text = c.ToString
                 End If
                 ' The poll is called directly after every request that passed

@@ -5,7 +5,7 @@ Partial Public Class Device
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Action codes of prepara_pulsante: each value is the N of the block If indice_pulsante = N that does it.
+    ''' Action codes of prepara_pulsante: each selects the block If indice_pulsante = Command.X that does it.
     ''' </summary>
     Public Enum Command As Byte
         WRT_INPUT = 1
