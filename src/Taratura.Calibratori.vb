@@ -179,7 +179,7 @@ Partial Public Class Taratura
         If ver_strum.Visible = True Then
             ' When ver_strum is visible, the value and type come from the form, not from the
             ' parameters. Neither is stored in valore_in_cal or tipo_in_cal.
-            PutCalVal(CDbl(Val(misura_calibratore.Text.ToString)), CByte(sel_cal.SelectedIndex))
+            PutCalVal(Val(misura_calibratore.Text.ToString), CByte(sel_cal.SelectedIndex))
         Else
             valore_in_cal = valore
             ' tipo already holds 16 here when type 0 was asked for above 200.
@@ -213,7 +213,7 @@ Partial Public Class Taratura
 
         ' Val reads only the leading number and always uses a period as decimal separator,
         ' whatever the culture. Text with no number gives 0.
-        x = CDbl(Val(misura_calibratore.Text.ToString))
+        x = Val(misura_calibratore.Text.ToString)
 
         ' The three device blocks are not exclusive: each checked box sends the setting in turn.
         ' The flags left by the last one decide what Button5_Click reads.
@@ -228,7 +228,7 @@ Partial Public Class Taratura
                 porta_microcal()
 
             Catch err As Exception
-                MsgBox(CStr(err.Message))
+                MsgBox(err.Message)
                 Exit Sub
             End Try
 
@@ -258,7 +258,7 @@ Partial Public Class Taratura
                 Seriale_calibratore.DtrEnable = False
 
             Catch err As Exception
-                MsgBox(CStr(err.Message))
+                MsgBox(err.Message)
                 Exit Sub
 
             End Try
@@ -296,7 +296,7 @@ Partial Public Class Taratura
                 Seriale_additel.DtrEnable = False
 
             Catch err As Exception
-                MsgBox(CStr(err.Message))
+                MsgBox(err.Message)
                 Exit Sub
 
             End Try
