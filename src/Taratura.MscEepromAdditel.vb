@@ -235,11 +235,9 @@ Partial Public Class Taratura
 
     Private Sub btn_calcolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_calcolo.Click
         Dim valore_calc As Single = 0
-        Dim valore_mis As Single = 0
         Dim valore_exc As Single = 0
 
         valore_exc = CDbl(txt_vexc.Text.ToString())
-        valore_mis = Val(txt_sens_MSC.Text.ToString())
 
         ' Sensitivity ratio is measured value over excitation, e.g. 12.5 / 5 gives "2.500". A zero
         ' excitation gives an infinite or NaN Single rather than an exception.
