@@ -811,7 +811,7 @@ Module Module1
 
         Dim C1, C2, C3, C4 As Char
 
-        Dim p1, p2, p3, p4 As Byte
+        Dim p1, p2, p3 As Byte
         ' Negative values are moved to their 16-bit two's-complement form: -1 becomes FFFF.
         If valorehex < 0 Then
             valorehex = valorehex + 65536
@@ -1042,7 +1042,7 @@ Module Module1
     ''' </summary>
     Public Sub crea_comando()
         Dim a As Single
-        Dim m, k As Int32
+        Dim k As Int32
 
         If abilita_tcp = False Then
             With comando
@@ -1435,7 +1435,6 @@ Module Module1
     ''' stop_misura flags.
     ''' </summary>
     Public Sub seriale()
-        Dim ricevuta() As Byte
         Dim ricevuta_bin As String = ""
         Dim value As Int32 = 0
         Dim hex_r As String
@@ -2817,7 +2816,6 @@ Module Module1
     ''' Receives one Modbus TCP reply into messaggio_Buffer, connecting first if invia_tcp did not.
     ''' </summary>
     Public Sub ricevi_tcp()
-        Dim lunghezza As Int32
 
 
         Try
@@ -2898,10 +2896,6 @@ Module Module1
         If tcpClient.Client.Connected = True Then
             Dim enc_invio As System.Text.Encoding = System.Text.Encoding.GetEncoding(28591)
 
-            Dim Si As String
-            Dim n_si, indice As Int16
-
-            Dim valore_in As Int32
 
             ' Sends lung_buff + 6 bytes, the MBAP header plus unit ID and PDU: 12 bytes for a
             ' read. The count comes from comando, so messageBytes must be the vettore_crc built by
@@ -3058,7 +3052,6 @@ Module Module1
         Dim segno As Byte
         Dim mantissa As UInt32
 
-        Dim esponente_finale As Byte
 
         segno = Int(exp / 128)
         esponente = ((exp - (segno * 128)) * 2) + Int(manth / 128)
@@ -3202,7 +3195,6 @@ Module Module1
         Dim segno As Byte
         Dim mantissa As UInt32
 
-        Dim esponente_finale As Byte
 
         segno = Int(exp / 128)
         esponente = ((exp - (segno * 128)) * 2) + Int(manth / 128)

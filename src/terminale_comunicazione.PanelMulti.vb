@@ -113,7 +113,7 @@ Partial Public Class terminale_comunicazione
         ''' </summary>
         Public Sub compila_panel_multi(ByVal dati() As String)
             Dim i As Integer, cnt_dati As Byte
-            Dim tempo(31), valore As String
+            Dim tempo(31) As String
             Dim somma As Double
             Dim t_attivali(31) As Boolean
             Dim t_valore(31) As Byte
