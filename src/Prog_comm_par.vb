@@ -258,9 +258,9 @@ Public Class Prog_comm_par
                                         invia_tcp(comando.vettore_crc)
                                     Catch ex As Exception
                                         If lingua_i = True Then
-                                            MsgBox("Errore di comunicazione TCP", MsgBoxStyle.Exclamation)
+                                            MsgBox("Socket non aperto", MsgBoxStyle.Information)
                                         Else
-                                            MsgBox("TCP communication error", MsgBoxStyle.Exclamation)
+                                            MsgBox("Socket not open", MsgBoxStyle.Information)
                                         End If
                                         Exit Sub
                                     End Try
