@@ -2901,7 +2901,7 @@ Partial Public Class Device
             If indice_pulsante = Command.WRT_ALARM Then
                 'out_alarm
                 If out_alarm.Checked = True Then
-                    prep1 = &H0
+                    prep1 = &HFF
                 End If
 
                 .funzion_ter = 5

@@ -112,6 +112,9 @@ Public Class DeviceTests
            End Sub)
         ' DAT3116: watchdog enable, event and power-up at 0x20-0x22, outputs 8-15 at 0x10-0x17 and 0-7 at 0x18-0x1F.
         Assert.Equal("1111111111111111111", Bit(&H10, 19))
+        ' Out alarm 1, checked, turns the alarm coil 0x23 on.
+        Ui(Sub() Clicca(Forms.Device.out_alarm))
+        Assert.Equal("1", Bit(&H23, 1))
         Ui(Sub() Clicca(Forms.Device.PUP_EV_p))
         Assert.Equal("110", Bit(&H20, 3))
     End Sub
