@@ -1298,8 +1298,8 @@ Module Module1
         Else
 
             ' The message counter doubles as the MBAP transaction ID, split big-endian into bytes
-            ' 0 and 1 (300 becomes 01 2C). It is reset once it exceeds 65535.
-            If numero_messaggi_tcp > 65535 Then numero_messaggi_tcp = 0
+            ' 0 and 1 (300 becomes 01 2C). It is reset once it reaches 65535, so it never exceeds it.
+            If numero_messaggi_tcp >= 65535 Then numero_messaggi_tcp = 0
 
             numero_messaggi_tcp = numero_messaggi_tcp + 1
 

@@ -58,6 +58,14 @@ Public Class DeviceTests
             Assert.Equal("Continuos Read", UiGet(Function() Forms.Device.Button_continuos.Text))
             Assert.True(UiGet(Function() Forms.Device.button_single_poll.Enabled))
         Next
+
+        ' After transaction ID 65535 the TCP requests start again from 1.
+        Apri(4)
+        Assert.Empty(Ui(Sub()
+                            Modbus.Module1.numero_messaggi_tcp = 65535
+                            Forms.Device.button_single_poll.PerformClick()
+                        End Sub))
+        Assert.Equal("1", UiGet(Function() Forms.Form1.Text_num_mess_tcp.Text))
     End Sub
 
     <Fact>
