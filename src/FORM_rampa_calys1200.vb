@@ -777,26 +777,21 @@ Public Class Form_rampa_calys1200
 
             inizializza()
             ' This is a Modbus request to unit 1 with function 4 (read input registers), for 20
-            ' registers from address 1.
+            ' registers from address 1, or 21 to 23 so that channels 5 to 7 are in the reply.
             comando.indirizzo_ter = 1
             comando.funzion_ter = 4
             comando.start_low_ter = 1
             comando.start_hi_ter = 0
             comando.n_reg_hi_ter = 0
-            comando.n_reg_low_ter = 20
+            comando.n_reg_low_ter = Math.Max(20, 16 + Cb_canale.SelectedIndex)
             crea_comando()
             If comando.rtu Then seriale()
 
-            ' Only channels 0 and 1 are read from this reply.
-            If Cb_canale.SelectedIndex = 0 Then
-                ' A function 4 reply starts with address, function and byte count. Input register
-                ' k, counted from 0 at the start address, therefore sits in bytes 3+2k and 4+2k,
-                ' high byte first. Bytes 33-34 are k=15 (register 16) and bytes 35-36 are k=16
-                ' (register 17). Example: bytes 0x01 and 0x2C give 300.
-                misura_out = (dati_ricevuti(33) * 256) + dati_ricevuti(34)
-            ElseIf Cb_canale.SelectedIndex = 1 Then
-                misura_out = (dati_ricevuti(35) * 256) + dati_ricevuti(36)
-            End If
+            ' A function 4 reply starts with address, function and byte count. Input register k,
+            ' counted from 0 at the start address, therefore sits in bytes 3+2k and 4+2k, high
+            ' byte first. Channel n is k=15+n (register 16+n): bytes 33-34 for channel 0, 35-36
+            ' for channel 1. Example: bytes 0x01 and 0x2C give 300.
+            misura_out = (dati_ricevuti(33 + 2 * Cb_canale.SelectedIndex) * 256) + dati_ricevuti(34 + 2 * Cb_canale.SelectedIndex)
 
             Txt_misura.AppendText(misura_out.ToString() + vbCrLf)
 

@@ -267,6 +267,13 @@ Public Class TaraturaStrumentiTests
         Assert.Equal("1 CEL", Stato(CALYS, "SOUR:TC"))
         Assert.Equal("300" & vbCrLf & "300" & vbCrLf, UiGet(Function() Forms.Form_rampa_calys1200.Txt_misura.Text))
         Assert.Equal(Drawing.Color.Red, UiGet(Function() Forms.Form_rampa_calys1200.Txt_misura.BackColor))
+        ' Channel 7 is register 23.
+        Slave.WriteRegs(1, 23, 400)
+        Assert.Empty(Ui(Sub()
+                            Forms.Form_rampa_calys1200.Cb_canale.SelectedIndex = 7
+                            Forms.Form_rampa_calys1200.Btcontrollo_misura.PerformClick()
+                        End Sub))
+        Assert.Equal("400" & vbCrLf & "400" & vbCrLf, UiGet(Function() Forms.Form_rampa_calys1200.Txt_misura.Text))
         Ui(Sub() Forms.Form_rampa_calys1200.Close())
     End Sub
 
